@@ -120,7 +120,7 @@ Partial Public Class Form1
             lst_movie.Items.Item(i).Tag = rdr("movie_id").ToString
 
             Try
-                img_movie.Images.Add(CType(rdr("movie_image"), String), Image.FromFile(Application.StartupPath + "\Images\" & rdr("movie_image")))
+                img_movie.Images.Add(CType(rdr("movie_image"), String), Image.FromFile((Application.StartupPath + "\Images\" & rdr("movie_image")).Replace("\", IO.Path.DirectorySeparatorChar)))
             Catch ex As Exception
 
             End Try

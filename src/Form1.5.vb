@@ -471,7 +471,7 @@ Partial Public Class Form1
    ''' </summary>
    Public Sub ImajlariTemizle()
       img_movie.Images.Clear()
-      img_movie.Images.Add("NullIco", Image.FromFile(Application.StartupPath & "\Data\Null.jpg"))
+      img_movie.Images.Add("NullIco", Image.FromFile((Application.StartupPath & "\Data\Null.jpg").Replace("\", IO.Path.DirectorySeparatorChar)))
    End Sub
 
 End Class

@@ -92,8 +92,8 @@ Partial Public Class Form1
         SaveFileDialog1.FileName = "zendetra_" & Date.Today.Day.ToString & "_" & Date.Today.Month.ToString & "_" & Date.Today.Year.ToString & ".rbf"
 
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            frm_lutfen_bekleyin.Show()
-            frm_lutfen_bekleyin.lbl_yıkleniyor.Text = "Veriler yedekleniyor.."
+            frm_excel_transfer.Show()
+            frm_excel_transfer.lbl_yıkleniyor.Text = "Veriler yedekleniyor.."
             Dim sFile As String = SaveFileDialog1.FileName()
             Dim strmZipOutputStream As ZipOutputStream
 
@@ -160,7 +160,7 @@ Partial Public Class Form1
             ' Finish writes the zip central directory. Without it the archive cannot be read back.
             strmZipOutputStream.Finish()
             strmZipOutputStream.Close()
-            frm_lutfen_bekleyin.Close()
+            frm_excel_transfer.Close()
 
             MsgBox("Veritabanı başarıyla yedeklendi", MsgBoxStyle.Information, "Veritabanı yedeklendi")
 
@@ -178,8 +178,8 @@ Partial Public Class Form1
         OpenFileDialog2.FileName = ""
 
         If OpenFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
-            frm_lutfen_bekleyin.Show()
-            frm_lutfen_bekleyin.lbl_yıkleniyor.Text = "Veritabanı açılıyor..."
+            frm_excel_transfer.Show()
+            frm_excel_transfer.lbl_yıkleniyor.Text = "Veritabanı açılıyor..."
             ' Temp is emptied first because every file left there after extraction is later moved
             ' into Images as a poster. Leftover files would be restored along with the backup.
             Dim geciciDosyalar() As String = Directory.GetFiles(Application.StartupPath & "\Temp\")
@@ -259,7 +259,7 @@ Partial Public Class Form1
             Next
 
 
-            frm_lutfen_bekleyin.Close()
+            frm_excel_transfer.Close()
             Cmd.Connection.Open()
             VideoListesi()
 

@@ -35,10 +35,10 @@ Public Class frm_browsing
     ''' </summary>
     Private Sub PictureBox1_LoadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles PictureBox1.LoadCompleted
         If IO.File.Exists(Application.StartupPath & "\Temp\" & IO.Path.GetFileName(ListBox1.Items(SIRA).ToString)) = False Then
-            PictureBox1.Image.Save(Application.StartupPath & "\Temp\" & IO.Path.GetFileName(ListBox1.Items(SIRA).ToString))
+            PictureBox1.Image.Save((Application.StartupPath & "\Temp\" & IO.Path.GetFileName(ListBox1.Items(SIRA).ToString)).Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
-        imageList1.Images.Add(IO.Path.GetFileName(ListBox1.Items(SIRA).ToString), Image.FromFile(Application.StartupPath & "\Temp\" & IO.Path.GetFileName(ListBox1.Items(SIRA).ToString)))
+        imageList1.Images.Add(IO.Path.GetFileName(ListBox1.Items(SIRA).ToString), Image.FromFile((Application.StartupPath & "\Temp\" & IO.Path.GetFileName(ListBox1.Items(SIRA).ToString)).Replace("\", IO.Path.DirectorySeparatorChar)))
         ListView1.BeginUpdate()
         ListView1.Items(SIRA).ImageKey = IO.Path.GetFileName(ListBox1.Items(SIRA).ToString)
         ListView1.EndUpdate()
@@ -466,7 +466,7 @@ Public Class frm_browsing
             WebClient1.DownloadFile(ImageLink, Application.StartupPath & "\images\" & ImageFileName)
             WebClient1.Dispose()
         End If
-        Form1.pic_movie.Image = Image.FromFile(Application.StartupPath & "\images\" & ImageFileName)
+        Form1.pic_movie.Image = Image.FromFile((Application.StartupPath & "\Images\" & ImageFileName).Replace("\", IO.Path.DirectorySeparatorChar))
     End Sub
 
     Sub TurkceAltyaziOrg()
@@ -627,7 +627,7 @@ Public Class frm_browsing
             ' existing key.
             If IO.File.Exists(Application.StartupPath & "\Images\" & Form1.txt_movie_pic.Text) = True Then
                 Form1.img_movie.Images.RemoveByKey(Form1.txt_movie_pic.Text)
-                Form1.img_movie.Images.Add(Form1.txt_movie_pic.Text, Image.FromFile(Application.StartupPath & "\Images\" & Form1.txt_movie_pic.Text))
+                Form1.img_movie.Images.Add(Form1.txt_movie_pic.Text, Image.FromFile((Application.StartupPath & "\Images\" & Form1.txt_movie_pic.Text).Replace("\", IO.Path.DirectorySeparatorChar)))
             End If
 
             Form1.FilmKaydet()
