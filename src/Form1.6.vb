@@ -200,6 +200,7 @@ Partial Public Class Form1
         If txt_movie_record_id.Text <> "" Then
             btn_kaydet.Enabled = True
             mnu_kaydet.Enabled = True
+            DuzenlemeAc()
         End If
 
     End Sub
@@ -247,7 +248,7 @@ Partial Public Class Form1
 
                     ' A numeric search also matches the IMDb id column. The clause is appended
                     ' after the LIKE conditions, as at the end of the export query.
-                    If IsNumeric(SearchText) Then SearchIMDBId = " or movie_imdb_id='" & SearchText & "'"
+                    If IsNumeric(SearchText) Then SearchIMDBId = " or movie_imdb_id='" & SearchText & "'" Else SearchIMDBId = ""
 
                     VideoListesi()
                 Else
@@ -349,7 +350,7 @@ Partial Public Class Form1
                 If lst_cast.SelectedItems.Count > 0 Then
                     SearchText = Replace(lst_cast.SelectedItems(0).SubItems(1).Text, "'", "´")
                     txt_search.Text = SearchText
-                    If IsNumeric(SearchText) Then SearchIMDBId = " or movie_imdb_id='" & SearchText & "'"
+                    If IsNumeric(SearchText) Then SearchIMDBId = " or movie_imdb_id='" & SearchText & "'" Else SearchIMDBId = ""
                     VideoListesi()
                 End If
             End If

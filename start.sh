@@ -1,0 +1,10 @@
+#!/usr/bin/env bash
+# Builds the program and starts it under Mono with its stand-ins (see README).
+set -euo pipefail
+here=$(cd "$(dirname "$0")" && pwd)
+dotnet build "$here/src/Zendetra.vbproj" -nologo -v q
+# Windows always has this sound-scheme key; frm_browsing and frm_fragman open it.
+mkdir -p ~/.mono/registry/CurrentUser/appevents/schemes/apps/explorer/navigating/.current
+export MONO_IOMAP=all LANG=tr_TR.UTF-8
+cd "$here/src/bin/Debug"
+exec mono Zendetra.exe "$@"

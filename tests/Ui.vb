@@ -1,0 +1,154 @@
+Imports System.Reflection
+Imports System.Threading
+
+
+''' <summary>
+''' Runs every test body on one STA thread, as the program runs on its UI thread, over a fresh
+''' copy of the shipped archive in the program's folder (Application.StartupPath, which under the
+''' test host is the host's folder), in the Turkish culture the program is written for. Modal dialogs are answered from a queue the test fills; one
+''' that nobody answered is cancelled and fails the test, so none is left open.
+''' </summary>
+Public Module Ui
+    Private ReadOnly Work As New Collections.Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly Answers As New Queue(Of Action(Of Form))
+    Public ReadOnly Messages As New List(Of String)
+    Private Unanswered As String
+
+    Sub New()
+        Dim t As New Thread(Sub()
+                                For Each a In Work.GetConsumingEnumerable()
+                                    a()
+                                Next
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.CurrentCulture = New Globalization.CultureInfo("tr-TR")
+        t.Start()
+    End Sub
+
+    Public ReadOnly Property Program As String
+        Get
+            Return Application.StartupPath
+        End Get
+    End Property
+
+    Public Sub Run(ByVal body As Action)
+        Dim done As New ManualResetEventSlim
+        Dim failure As Exception = Nothing
+        Work.Add(Sub()
+                     Dim timer As New System.Windows.Forms.Timer With {.Interval = 30}
+                     AddHandler timer.Tick, AddressOf AnswerModal
+                     Try
+                         Prepare()
+                         timer.Start()
+                         body()
+                         If Unanswered IsNot Nothing Then Throw New Exception("unanswered dialog: " & Unanswered)
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         timer.Dispose()
+                         For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                             f.Dispose()
+                         Next
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+    End Sub
+
+    Private Sub Prepare()
+        Answers.Clear()
+        Messages.Clear()
+        Unanswered = Nothing
+        Dim shipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data")
+        For Each folder In {"Data", "Images", "Temp"}
+            Dim p As String = Path.Combine(Program, folder)
+            If Directory.Exists(p) Then Directory.Delete(p, True)
+            Directory.CreateDirectory(p)
+        Next
+        For Each f In Directory.GetFiles(shipped)
+            File.Copy(f, Path.Combine(Program, "Data", Path.GetFileName(f)))
+        Next
+    End Sub
+
+    ''' <summary>Answers the next message box with the given button.</summary>
+    Public Sub Answer(Optional ByVal result As DialogResult = DialogResult.OK)
+        Answers.Enqueue(Sub(f) f.DialogResult = result)
+    End Sub
+
+    ''' <summary>Types the path into the next file dialog and presses its open/save button.</summary>
+    Public Sub AnswerFile(ByVal dialog As FileDialog, ByVal file As String)
+        Answers.Enqueue(Sub(f)
+                            Field(Of ComboBox)(dialog, "fileNameComboBox").Text = file
+                            Field(Of Button)(dialog, "openSaveButton").PerformClick()
+                        End Sub)
+    End Sub
+
+    ''' <summary>Chooses the folder in the next folder dialog and presses OK.</summary>
+    Public Sub AnswerFolder(ByVal dialog As FolderBrowserDialog, ByVal folder As String)
+        Answers.Enqueue(Sub(f)
+                            dialog.SelectedPath = folder
+                            f.DialogResult = DialogResult.OK
+                        End Sub)
+    End Sub
+
+    Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
+        Dim modal As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        If modal Is Nothing Then Exit Sub
+        Dim text As String = modal.Text
+        Dim body As FieldInfo = modal.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If body IsNot Nothing Then text = CStr(body.GetValue(modal))
+        Messages.Add(text)
+        If Answers.Count > 0 Then
+            Answers.Dequeue()(modal)
+        Else
+            Unanswered = If(Unanswered, text)
+            modal.DialogResult = DialogResult.Cancel
+        End If
+    End Sub
+
+    Private Function Field(Of T)(ByVal owner As Object, ByVal name As String) As T
+        Dim type As Type = owner.GetType()
+        Do Until type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing
+            type = type.BaseType
+        Loop
+        Return CType(type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), T)
+    End Function
+
+    ''' <summary>Calls a form's own handler or method by name, as its event would.</summary>
+    Public Function Handler(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Try
+            Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    ''' <summary>Lets the forms handle what is queued for them, for about the given time.</summary>
+    Public Sub Pump(Optional ByVal milliseconds As Integer = 100)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While Date.Now < until
+    End Sub
+
+    Public ReadOnly Property Main As Zendetra.Form1
+        Get
+            Return Zendetra.My.MyProject.Forms.Form1
+        End Get
+    End Property
+
+    ''' <summary>Adds a film row straight to the archive, for tests that start from films.</summary>
+    Public Sub AddFilm(ByVal imdbId As String, ByVal original As String, ByVal turkish As String, Optional ByVal genre As String = "", Optional ByVal director As String = "", Optional ByVal file As String = "", Optional ByVal cast As String = "")
+        Dim c As New Data.OleDb.OleDbConnection("Data Source=" & Path.Combine(Program, "Data", "moviedata.mdb"))
+        c.Open()
+        Dim cmd As New Data.OleDb.OleDbCommand With {.Connection = c, .CommandText = "insert into tblMovies(movie_imdb_id,movie_original_name,movie_turkish_name,movie_type,movie_director,movie_file,movie_image,movie_cast,movie_date,movie_year) values(?,?,?,?,?,?,?,?,'01.02.2003',2003)"}
+        For Each v In {imdbId, original, turkish, genre, director, file, imdbId & ".jpg", cast}
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        cmd.ExecuteNonQuery()
+        c.Close()
+    End Sub
+End Module
