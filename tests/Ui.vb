@@ -61,6 +61,8 @@ Public Module Ui
         Answers.Clear()
         Messages.Clear()
         Unanswered = Nothing
+        ' Windows always has the sound-scheme key that frm_browsing and frm_fragman open.
+        Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".mono/registry/CurrentUser/appevents/schemes/apps/explorer/navigating/.current"))
         Dim shipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data")
         For Each folder In {"Data", "Images", "Temp"}
             Dim p As String = Path.Combine(Program, folder)
@@ -133,6 +135,15 @@ Public Module Ui
             Thread.Sleep(10)
         Loop While Date.Now < until
     End Sub
+
+    ''' <summary>A copy of the small video shipped under media/, under the given name, in a new folder.</summary>
+    Public Function Video(ByVal name As String, Optional ByVal folder As String = Nothing) As String
+        folder = If(folder, Path.Combine(Path.GetTempPath(), "zendetra-" & Guid.NewGuid().ToString("N")))
+        Directory.CreateDirectory(folder)
+        Dim file As String = Path.Combine(folder, name)
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "media", "sample.avi"), file)
+        Return file
+    End Function
 
     Public ReadOnly Property Main As Zendetra.Form1
         Get

@@ -1,0 +1,97 @@
+''' <summary>Adding films from video files: by hand, from a file, from a folder.</summary>
+Public Class VideoFileTests
+
+    <Fact>
+    Public Sub Elle_tanimla_reads_the_file_and_saves_a_new_selected_row()
+        Ui.Run(Sub()
+                   AddFilm("0110912", "Pulp Fiction", "Ucuz Roman")
+                   Main.Show()
+                   Dim file As String = Video("Yüzüklerin.Efendisi'nin.Dönüşü.avi")
+                   AnswerFile(Main.OpenFileDialog1, file)
+                   Main.btn_elle_tanimla.PerformClick()
+                   Dim info As String = Main.txt_movie_info.Text
+                   Assert.Contains("Dosya Boyutu : 83,61 KB", info)
+                   Assert.Contains("Türü : MPEG-4 Visual", info)
+                   Assert.Contains("Çözünürlük : 32x24", info)
+                   Assert.Contains("FPS : 1.000", info)
+                   Assert.Contains("Format : MPEG Audio", info)
+                   Assert.Contains("Süre : 56 s", info)
+                   Assert.Equal(Zendetra.GetMd5.getMD5Hash(file), Main.txt_md5.Text)
+                   Assert.Equal(file, Main.lst_movie_files.Items(0).Text)
+                   Assert.Equal("Yuzuklerin Efendisi'nin Donusu", Main.txt_orijinal_isim.Text)
+                   Assert.Equal("Yuzuklerin Efendisi'nin Donusu", Main.txt_turkce_isim.Text)
+                   Assert.Equal("1 dak", Main.txt_sure.Text)
+                   Main.txt_imdb_id.Text = "0167260"
+                   Main.txt_vizyon_tarihi.Text = "17.12.2003"
+                   Main.txt_yil.Text = "2003"
+                   Main.btn_kaydet.PerformClick()
+                   Assert.Equal("2 adet kayıt listelendi", Main.lbl_comment.Text)
+                   Dim added As ListViewItem = Main.lst_movie.SelectedItems(0)
+                   Assert.Equal("Yuzuklerin Efendisi´nin Donusu", added.SubItems(2).Text)
+                   Assert.Equal("1 dak", added.SubItems(8).Text)
+                   Assert.Equal("0167260", added.SubItems(13).Text)
+                   Assert.Equal(file, Main.lst_movie_files.Items(0).Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Dosyadan_ekle_reads_the_file_and_opens_the_search_window()
+        Ui.Run(Sub()
+                   Main.Show()
+                   Dim file As String = Video("The.Matrix.avi")
+                   AnswerFile(Main.OpenFileDialog1, file)
+                   Main.btn_dosyadan_ekle.PerformClick()
+                   Assert.Contains("Türü : MPEG-4 Visual", Main.txt_movie_info.Text)
+                   Assert.Equal(Zendetra.GetMd5.getMD5Hash(file), Main.txt_md5.Text)
+                   Assert.Equal(file, Main.lst_movie_files.Items(0).Text)
+                   Dim browsing = Zendetra.My.MyProject.Forms.frm_browsing
+                   Assert.True(browsing.Visible)
+                   Assert.Equal("The Matrix", browsing.txt_movie_name.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Klasorden_ekle_lists_video_files_below_a_folder_and_imports_the_checked_ones_once()
+        Ui.Run(Sub()
+                   Dim folder As String = Path.GetDirectoryName(Video("Heat.avi"))
+                   Video("ALIEN.AVI", Path.Combine(folder, "alt"))
+                   IO.File.WriteAllText(Path.Combine(folder, "notlar.txt"), "")
+                   Main.Show()
+                   Main.btn_klasor_ekle.PerformClick()
+                   Dim toplu = Zendetra.My.MyProject.Forms.frm_toplu_aktar
+                   AnswerFolder(toplu.fBrowser, folder)
+                   toplu.Button1.PerformClick()
+                   Assert.Equal("2 adet dosya bulundu", toplu.lbl_comment.Text)
+                   Assert.Equal({Path.Combine(folder, "Heat.avi"), Path.Combine(folder, "alt", "ALIEN.AVI")}, toplu.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+                   Answer()
+                   toplu.btn_secilekleri_aktar.PerformClick()
+                   Assert.Equal("Hiçbir dosya aktarım için seçilmedi!", Messages.Last())
+                   toplu.btn_tumunu_sec.PerformClick()
+                   Assert.Equal(2, toplu.ListView1.CheckedItems.Count)
+                   toplu.btn_secimi_kaldir.PerformClick()
+                   Assert.Equal(0, toplu.ListView1.CheckedItems.Count)
+                   toplu.btn_tumunu_sec.PerformClick()
+                   toplu.chk_arsivdekileri_atla.Checked = True
+                   Answer()
+                   toplu.btn_secilekleri_aktar.PerformClick()
+                   Assert.StartsWith("2 adet kayıt aktarıldı", Messages.Last())
+                   Assert.Equal("2 adet kayıt listelendi", Main.lbl_comment.Text)
+                   Assert.Equal({"ALIEN", "Heat"}, Main.lst_movie.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text).ToArray())
+                   Main.lst_movie.Items(1).Selected = True
+                   Assert.Equal("1 dak", Main.txt_sure.Text)
+                   Assert.Contains("Türü : MPEG-4 Visual", Main.txt_movie_info.Text)
+                   Assert.Equal(Path.Combine(folder, "Heat.avi"), Main.lst_movie_files.Items(0).Text)
+
+                   Main.btn_klasor_ekle.PerformClick()
+                   toplu = Zendetra.My.MyProject.Forms.frm_toplu_aktar
+                   AnswerFolder(toplu.fBrowser, folder)
+                   toplu.Button1.PerformClick()
+                   toplu.btn_tumunu_sec.PerformClick()
+                   toplu.chk_arsivdekileri_atla.Checked = True
+                   Answer()
+                   toplu.btn_secilekleri_aktar.PerformClick()
+                   Assert.StartsWith("0 adet kayıt aktarıldı", Messages.Last())
+                   Assert.Equal("2 adet kayıt listelendi", Main.lbl_comment.Text)
+               End Sub)
+    End Sub
+End Class
