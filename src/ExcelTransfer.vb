@@ -42,7 +42,8 @@ Module ExcelTransfer
 
     ''' <summary>
     ''' Fills Form1.DataGridView1 with the first sheet of the workbook the user picks in Form1's
-    ''' open dialog, row for row, header row first. A file that is not a workbook throws.
+    ''' open dialog, row for row, header row first; an empty cell gives "". A file that is not a
+    ''' workbook throws.
     ''' </summary>
     Public Sub TransferFromExcel()
         Form1.OpenFileDialog2.Filter = "Excel Dosyaları (*.xlsx)|*.xlsx|All files (*.*)|*.*"
@@ -53,7 +54,7 @@ Module ExcelTransfer
         Form1.DataGridView1.Rows.Clear()
         Form1.DataGridView1.ColumnCount = Math.Max(1, Sayfa.Select(Function(s) s.Count).DefaultIfEmpty(0).Max())
         For Each Satir In Sayfa
-            Form1.DataGridView1.Rows.Add(Satir.Values.ToArray())
+            Form1.DataGridView1.Rows.Add(Satir.Values.Select(Function(Hucre) If(Hucre, "")).ToArray())
         Next
     End Sub
 

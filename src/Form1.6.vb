@@ -636,6 +636,8 @@ Partial Public Class Form1
         dr.Close()
 
         If lst_movie.View = View.LargeIcon Then
+            ListView1.Items.Clear()
+            frm_excel_transfer.Close()
             MsgBox("Excel'e aktarım için lütfen görünüm'ü Vitrin'den Detaylı Listeye çeviriniz!", MsgBoxStyle.Information, "Excel Transfer işlemi Yapılamadı")
             Exit Sub
         End If
