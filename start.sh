@@ -6,5 +6,7 @@ dotnet build "$here/src/Zendetra.vbproj" -nologo -v q
 # Windows always has this sound-scheme key; frm_browsing and frm_fragman open it.
 mkdir -p ~/.mono/registry/CurrentUser/appevents/schemes/apps/explorer/navigating/.current
 export MONO_IOMAP=all LANG=tr_TR.UTF-8
+# The desktop's opener and Windows Explorer: stand-ins that record what they were asked to open.
+export PATH="$here/stubs/bin:$PATH" ZENDETRA_OPEN_LOG="${ZENDETRA_OPEN_LOG:-/tmp/zendetra-open.log}"
 cd "$here/src/bin/Debug"
 exec mono Zendetra.exe "$@"

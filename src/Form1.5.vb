@@ -383,9 +383,9 @@ Partial Public Class Form1
    Private Sub btn_yurut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_yurut.Click
       If lst_movie.SelectedItems.Count > 0 Then
          ' Plays only if the stored path exists. Process.Start opens it with the program
-         ' associated with its file type.
+         ' associated with its file type; elsewhere than Windows, xdg-open does that.
          If File.Exists(lst_movie_files.Items.Item(0).Text) Then
-            Process.Start(lst_movie_files.Items.Item(0).Text)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & lst_movie_files.Items.Item(0).Text & """") Else Process.Start(lst_movie_files.Items.Item(0).Text)
          End If
       End If
    End Sub

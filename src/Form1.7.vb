@@ -64,13 +64,13 @@ Partial Public Class Form1
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
 
         ' The id is stored without the "tt" prefix, so the prefix is added here.
-        If txt_imdb_id.Text <> "" Then System.Diagnostics.Process.Start("http://www.imdb.com/title/tt" & txt_imdb_id.Text & "/")
+        If txt_imdb_id.Text <> "" Then If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & "http://www.imdb.com/title/tt" & txt_imdb_id.Text & "/" & """") Else System.Diagnostics.Process.Start("http://www.imdb.com/title/tt" & txt_imdb_id.Text & "/")
 
     End Sub
 
 
     Private Sub mnu_yurut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_yurut.Click
-        If File.Exists(lst_movie_files.Items(0).Text) Then System.Diagnostics.Process.Start(lst_movie_files.Items(0).Text)
+        If File.Exists(lst_movie_files.Items(0).Text) Then If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & lst_movie_files.Items(0).Text & """") Else System.Diagnostics.Process.Start(lst_movie_files.Items(0).Text)
     End Sub
 
 
@@ -134,17 +134,17 @@ Partial Public Class Form1
 
             Cmd.Connection.Open()
             For Each ImageFile In subDir
-                Dim strImageEntry As String = ImageFolder & ImageFile.ToString
+                Dim strImageEntry As String = ImageFolder & ImageFile.Name
                 If File.Exists(strImageEntry) Then
                     Dim strFile As String
-                    strFile = Path.GetFileName(ImageFolder & ImageFile.ToString)
+                    strFile = Path.GetFileName(ImageFolder & ImageFile.Name)
                     Dim objZipEntry As ZipEntry
                     objZipEntry = New ZipEntry(strFile)
                     objZipEntry.DateTime = DateTime.Now
                     strmZipOutputStream.PutNextEntry(objZipEntry)
 
                     Dim objFileStream As FileStream
-                    objFileStream = File.OpenRead(ImageFolder & ImageFile.ToString)
+                    objFileStream = File.OpenRead(ImageFolder & ImageFile.Name)
                     Dim intByteCount As Integer = 1
 
                     While intByteCount > 0
@@ -165,6 +165,7 @@ Partial Public Class Form1
             MsgBox("Veritabanı başarıyla yedeklendi", MsgBoxStyle.Information, "Veritabanı yedeklendi")
 
         Else
+            Cmd.Connection.Open()
             Exit Sub
         End If
     End Sub
@@ -297,7 +298,7 @@ Partial Public Class Form1
 
                             frm_tasima_goster.ProgressBar1.Value = videoCounter + 1
 
-                            Cmd.CommandText = "select movie_file from tblMovies where movie_id=" & lst_movie.SelectedItems(0).Tag
+                            Cmd.CommandText = "select movie_file from tblMovies where movie_id=" & lst_movie.Items(videoCounter).Tag
                             Dim reader As OleDbDataReader = Cmd.ExecuteReader
                             reader.Read()
                             ' The stored path holds ´ where the real path has an apostrophe, so it
@@ -305,7 +306,13 @@ Partial Public Class Form1
                             Dim videoCurrentFile As String = Replace(reader.Item("movie_file"), "´", "'")
                             Dim videoFileName As String = Path.GetFileName(Replace(reader.Item("movie_file"), "´", "'"))
                             reader.Close()
-                            MsgBox(videoFileName & vbCrLf & videoTotalPath & "\" & StringTemizle(videoFileName))
+                            Dim videoNewFile As String = (videoTotalPath & "\" & videoFileName).Replace("\", Path.DirectorySeparatorChar)
+                            File.Move(videoCurrentFile, videoNewFile)
+                            Cmd.CommandText = "update tblMovies set movie_file=? where movie_id=?"
+                            Cmd.Parameters.AddWithValue("?", StringTemizle(videoNewFile))
+                            Cmd.Parameters.AddWithValue("?", lst_movie.Items(videoCounter).Tag)
+                            Cmd.ExecuteNonQuery()
+                            Cmd.Parameters.Clear()
 
                         End If
                     End If

@@ -23,8 +23,25 @@ Public Module Ui
         t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.CurrentCulture = New Globalization.CultureInfo("tr-TR")
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/bin")) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Environment.SetEnvironmentVariable("ZENDETRA_OPEN_LOG", OpenLog)
         t.Start()
     End Sub
+
+    Public ReadOnly OpenLog As String = Path.Combine(Path.GetTempPath(), "zendetra-open-" & Guid.NewGuid().ToString("N") & ".log")
+
+    ''' <summary>
+    ''' What the opener and Explorer stand-ins were asked to open, in order, once the given count
+    ''' of them has finished (they run on their own, so a little longer, for any late one).
+    ''' </summary>
+    Public Function Opened(ByVal count As Integer) As String()
+        For i As Integer = 1 To 100
+            If IO.File.Exists(OpenLog) AndAlso IO.File.ReadAllLines(OpenLog).Length >= count Then Exit For
+            Thread.Sleep(50)
+        Next
+        Thread.Sleep(300)
+        Return If(IO.File.Exists(OpenLog), IO.File.ReadAllLines(OpenLog), {}).OrderBy(Function(l) l, StringComparer.Ordinal).ToArray()
+    End Function
 
     Public ReadOnly Property Program As String
         Get
@@ -59,6 +76,7 @@ Public Module Ui
 
     Private Sub Prepare()
         Answers.Clear()
+        IO.File.Delete(OpenLog)
         Messages.Clear()
         Unanswered = Nothing
         ' Windows always has the sound-scheme key that frm_browsing and frm_fragman open.
