@@ -23,9 +23,12 @@ Module StringModul
         Return Metin
     End Function
 
-    ''' <summary>Tags are dropped and entities such as &amp;amp; turned back into their characters.</summary>
+    ''' <summary>
+    ''' Tags are dropped and entities such as &amp;amp; turned back into their characters. Links
+    ''' (&lt;a ...&gt; and &lt;/a&gt;) stay: the IMDb readers cut names out of them afterwards.
+    ''' </summary>
     Public Function ClearHTML(ByVal Metin As String) As String
-        Return Net.WebUtility.HtmlDecode(Regex.Replace(Metin & "", "<[^>]*>", ""))
+        Return Net.WebUtility.HtmlDecode(Regex.Replace(Metin & "", "<(?!/?a[\s>])[^>]*>", ""))
     End Function
 
     ''' <summary>Apostrophes are stored as "´", the form the readers turn back.</summary>

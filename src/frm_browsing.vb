@@ -462,8 +462,8 @@ Public Class frm_browsing
     ''' </summary>
     Sub DownloadImage(ByVal ImageLink As String, ByVal ImageFileName As String)
         Dim WebClient1 As New System.Net.WebClient()
-        If IO.File.Exists(Application.StartupPath & "\images\" & ImageFileName) = False Then
-            WebClient1.DownloadFile(ImageLink, Application.StartupPath & "\images\" & ImageFileName)
+        If IO.File.Exists(Application.StartupPath & "\Images\" & ImageFileName) = False Then
+            WebClient1.DownloadFile(ImageLink, Application.StartupPath & "\Images\" & ImageFileName)
             WebClient1.Dispose()
         End If
         Form1.pic_movie.Image = Image.FromFile((Application.StartupPath & "\Images\" & ImageFileName).Replace("\", IO.Path.DirectorySeparatorChar))

@@ -25,6 +25,9 @@ Public Module Ui
         t.CurrentCulture = New Globalization.CultureInfo("tr-TR")
         Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/bin")) & ":" & Environment.GetEnvironmentVariable("PATH"))
         Environment.SetEnvironmentVariable("ZENDETRA_OPEN_LOG", OpenLog)
+        ' The browser engine and web sites stand-ins, as the start command sets them.
+        Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & StartWebServer("1"))
         t.Start()
     End Sub
 
@@ -41,6 +44,30 @@ Public Module Ui
         Next
         Thread.Sleep(300)
         Return If(IO.File.Exists(OpenLog), IO.File.ReadAllLines(OpenLog), {}).OrderBy(Function(l) l, StringComparer.Ordinal).ToArray()
+    End Function
+
+    ''' <summary>Starts the web stand-in server with the given newest version; returns its port.</summary>
+    Public Function StartWebServer(ByVal newest As String) As Integer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebServer.exe")
+        Dim server As Process = Process.Start(New ProcessStartInfo("mono", String.Format("{0} --port {1} --surum {2}", exe, port, newest)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        server.StandardOutput.ReadLine()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() server.Kill()
+        Return port
+    End Function
+
+    ''' <summary>Lets the forms run until the condition holds, for at most the given seconds.</summary>
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
+        Dim until As Date = Date.Now.AddSeconds(seconds)
+        Do Until condition()
+            If Date.Now > until Then Return False
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Return True
     End Function
 
     Public ReadOnly Property Program As String
