@@ -384,7 +384,8 @@ Public Class frm_browsing
     ''' <summary>
     ''' These are separate Ifs, not ElseIf. If a handler changes URLYon (IMDBSearchResult sets
     ''' "Info", IMDBReadInfo sets "TurkceInfo"), the later checks run in this same call, against the
-    ''' document that just finished loading.
+    ''' document that just finished loading. A search that found nothing has already hidden the
+    ''' loading label, and its status stays.
     ''' </summary>
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
 
@@ -402,7 +403,7 @@ Public Class frm_browsing
                 Call TurkceAltyaziOrg()
             End If
 
-            If GetMovieInfo.URLYon <> "TurkceInfo" Then
+            If GetMovieInfo.URLYon <> "TurkceInfo" And lbl_loading.Visible Then
                 lbl_loading.Visible = False
                 lbl_status.Text = "İşlem tamamlandı"
             End If

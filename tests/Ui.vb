@@ -140,6 +140,41 @@ Public Module Ui
                         End Sub)
     End Sub
 
+    ''' <summary>Types the text into the next input box and presses its OK button.</summary>
+    Public Sub AnswerInput(ByVal text As String)
+        Answers.Enqueue(Sub(f)
+                            f.Controls.OfType(Of TextBox).First().Text = text
+                            CType(f.AcceptButton, Button).PerformClick()
+                        End Sub)
+    End Sub
+
+    ''' <summary>Runs a statement on the archive the program uses, with the given values.</summary>
+    Public Sub Sql(ByVal statement As String, ParamArray values() As Object)
+        Dim c As New Data.OleDb.OleDbConnection("Data Source=" & Path.Combine(Program, "Data", "moviedata.mdb"))
+        c.Open()
+        Dim cmd As New Data.OleDb.OleDbCommand With {.Connection = c, .CommandText = statement}
+        For Each v In values
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        cmd.ExecuteNonQuery()
+        c.Close()
+    End Sub
+
+    ''' <summary>The named column of each row a query gives, as text.</summary>
+    Public Function Column(ByVal statement As String, ByVal name As String) As String()
+        Dim c As New Data.OleDb.OleDbConnection("Data Source=" & Path.Combine(Program, "Data", "moviedata.mdb"))
+        c.Open()
+        Dim cmd As New Data.OleDb.OleDbCommand With {.Connection = c, .CommandText = statement}
+        Dim r = cmd.ExecuteReader()
+        Dim rows As New List(Of String)
+        Do While r.Read()
+            rows.Add(r(name).ToString())
+        Loop
+        r.Close()
+        c.Close()
+        Return rows.ToArray()
+    End Function
+
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
         Dim modal As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If modal Is Nothing Then Exit Sub
@@ -198,13 +233,6 @@ Public Module Ui
 
     ''' <summary>Adds a film row straight to the archive, for tests that start from films.</summary>
     Public Sub AddFilm(ByVal imdbId As String, ByVal original As String, ByVal turkish As String, Optional ByVal genre As String = "", Optional ByVal director As String = "", Optional ByVal file As String = "", Optional ByVal cast As String = "")
-        Dim c As New Data.OleDb.OleDbConnection("Data Source=" & Path.Combine(Program, "Data", "moviedata.mdb"))
-        c.Open()
-        Dim cmd As New Data.OleDb.OleDbCommand With {.Connection = c, .CommandText = "insert into tblMovies(movie_imdb_id,movie_original_name,movie_turkish_name,movie_type,movie_director,movie_file,movie_image,movie_cast,movie_date,movie_year) values(?,?,?,?,?,?,?,?,'01.02.2003',2003)"}
-        For Each v In {imdbId, original, turkish, genre, director, file, imdbId & ".jpg", cast}
-            cmd.Parameters.AddWithValue("?", v)
-        Next
-        cmd.ExecuteNonQuery()
-        c.Close()
+        Sql("insert into tblMovies(movie_imdb_id,movie_original_name,movie_turkish_name,movie_type,movie_director,movie_file,movie_image,movie_cast,movie_date,movie_year) values(?,?,?,?,?,?,?,?,'01.02.2003',2003)", imdbId, original, turkish, genre, director, file, imdbId & ".jpg", cast)
     End Sub
 End Module
