@@ -40,7 +40,7 @@ Public Class VideoFileTests
                    Main.Show()
                    Dim file As String = Video("The.Matrix.avi")
                    AnswerFile(Main.OpenFileDialog1, file)
-                   Main.btn_dosyadan_ekle.PerformClick()
+                   Main.mnu_dosyadan_ekle.PerformClick()
                    Assert.Contains("Türü : MPEG-4 Visual", Main.txt_movie_info.Text)
                    Assert.Equal(Zendetra.GetMd5.getMD5Hash(file), Main.txt_md5.Text)
                    Assert.Equal(file, Main.lst_movie_files.Items(0).Text)
@@ -57,10 +57,20 @@ Public Class VideoFileTests
                    Video("ALIEN.AVI", Path.Combine(folder, "alt"))
                    IO.File.WriteAllText(Path.Combine(folder, "notlar.txt"), "")
                    Main.Show()
-                   Main.btn_klasor_ekle.PerformClick()
-                   Dim toplu = Zendetra.My.MyProject.Forms.frm_toplu_aktar
-                   AnswerFolder(toplu.fBrowser, folder)
-                   toplu.Button1.PerformClick()
+                   Dim scan = Function(opener As ToolStripItem) As Zendetra.frm_toplu_aktar
+                                  opener.PerformClick()
+                                  Dim f = Zendetra.My.MyProject.Forms.frm_toplu_aktar
+                                  AnswerFolder(f.fBrowser, folder)
+                                  f.Button1.PerformClick()
+                                  Return f
+                              End Function
+                   Dim importAll = Sub(f As Zendetra.frm_toplu_aktar)
+                                       f.btn_tumunu_sec.PerformClick()
+                                       f.chk_arsivdekileri_atla.Checked = True
+                                       Answer()
+                                       f.btn_secilekleri_aktar.PerformClick()
+                                   End Sub
+                   Dim toplu = scan(Main.btn_klasor_ekle)
                    Assert.Equal("2 adet dosya bulundu", toplu.lbl_comment.Text)
                    Assert.Equal({Path.Combine(folder, "Heat.avi"), Path.Combine(folder, "alt", "ALIEN.AVI")}, toplu.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
                    Answer()
@@ -70,10 +80,7 @@ Public Class VideoFileTests
                    Assert.Equal(2, toplu.ListView1.CheckedItems.Count)
                    toplu.btn_secimi_kaldir.PerformClick()
                    Assert.Equal(0, toplu.ListView1.CheckedItems.Count)
-                   toplu.btn_tumunu_sec.PerformClick()
-                   toplu.chk_arsivdekileri_atla.Checked = True
-                   Answer()
-                   toplu.btn_secilekleri_aktar.PerformClick()
+                   importAll(toplu)
                    Assert.StartsWith("2 adet kayıt aktarıldı", Messages.Last())
                    Assert.Equal("2 adet kayıt listelendi", Main.lbl_comment.Text)
                    Assert.Equal({"ALIEN", "Heat"}, Main.lst_movie.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text).ToArray())
@@ -82,14 +89,7 @@ Public Class VideoFileTests
                    Assert.Contains("Türü : MPEG-4 Visual", Main.txt_movie_info.Text)
                    Assert.Equal(Path.Combine(folder, "Heat.avi"), Main.lst_movie_files.Items(0).Text)
 
-                   Main.btn_klasor_ekle.PerformClick()
-                   toplu = Zendetra.My.MyProject.Forms.frm_toplu_aktar
-                   AnswerFolder(toplu.fBrowser, folder)
-                   toplu.Button1.PerformClick()
-                   toplu.btn_tumunu_sec.PerformClick()
-                   toplu.chk_arsivdekileri_atla.Checked = True
-                   Answer()
-                   toplu.btn_secilekleri_aktar.PerformClick()
+                   importAll(scan(Main.mnu_klasorden_ekle))
                    Assert.StartsWith("0 adet kayıt aktarıldı", Messages.Last())
                    Assert.Equal("2 adet kayıt listelendi", Main.lbl_comment.Text)
                End Sub)
