@@ -166,6 +166,11 @@ Public Class ArchiveTests
                    Assert.Equal("1999", Main.txt_yil.Text)
                    Assert.Equal("Keanu C. Reeves", Main.lst_cast.Items(0).Text)
                    Assert.Equal("Belgesel", Main.cmb_type.Text)
+                   Main.btn_duzenle.PerformClick()
+                   Main.btn_icerik_temizle.PerformClick()
+                   Assert.Equal("", Main.txt_turkce_isim.Text)
+                   Assert.Empty(Main.lst_cast.Items)
+                   Assert.Equal("/films/matrix.avi", Main.lst_movie_files.Items(0).Text)
                End Sub)
     End Sub
 
