@@ -207,15 +207,6 @@ Public Module Ui
         End Try
     End Function
 
-    ''' <summary>Lets the forms handle what is queued for them, for about the given time.</summary>
-    Public Sub Pump(Optional ByVal milliseconds As Integer = 100)
-        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
-        Do
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop While Date.Now < until
-    End Sub
-
     ''' <summary>A copy of the small video shipped under media/, under the given name, in a new folder.</summary>
     Public Function Video(ByVal name As String, Optional ByVal folder As String = Nothing) As String
         folder = If(folder, Path.Combine(Path.GetTempPath(), "zendetra-" & Guid.NewGuid().ToString("N")))
