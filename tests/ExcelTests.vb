@@ -2,18 +2,8 @@
 Public Class ExcelTests
 
     Private Shared Function Rows() As String()
-        Dim c As New Data.OleDb.OleDbConnection("Data Source=" & Path.Combine(Program, "Data", "moviedata.mdb"))
-        c.Open()
-        Dim cmd As New Data.OleDb.OleDbCommand With {.Connection = c, .CommandText = "select * from tblMovies order by movie_id"}
-        Dim r = cmd.ExecuteReader()
-        Dim list As New List(Of String)
         Dim columns() As String = {"movie_imdb_id", "movie_original_name", "movie_turkish_name", "movie_category", "movie_type", "movie_director", "movie_script_writer", "movie_language", "movie_country", "movie_date", "movie_year", "movie_imdb_rate", "movie_imdb_rate_count", "movie_time", "movie_cast", "movie_file", "movie_image", "movie_english_topic", "movie_turkish_topic", "movie_record_date"}
-        Do While r.Read()
-            list.Add(String.Join("|", columns.Select(Function(n) r(n).ToString())))
-        Loop
-        r.Close()
-        c.Close()
-        Return list.ToArray()
+        Return Column("select " & String.Join("||'|'||", columns) & " as row from tblMovies order by movie_id", "row")
     End Function
 
     <Fact>

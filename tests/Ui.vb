@@ -148,10 +148,16 @@ Public Module Ui
                         End Sub)
     End Sub
 
-    ''' <summary>Runs a statement on the archive the program uses, with the given values.</summary>
-    Public Sub Sql(ByVal statement As String, ParamArray values() As Object)
+    ''' <summary>An open connection to the archive the program uses.</summary>
+    Private Function Archive() As Data.OleDb.OleDbConnection
         Dim c As New Data.OleDb.OleDbConnection("Data Source=" & Path.Combine(Program, "Data", "moviedata.mdb"))
         c.Open()
+        Return c
+    End Function
+
+    ''' <summary>Runs a statement on the archive the program uses, with the given values.</summary>
+    Public Sub Sql(ByVal statement As String, ParamArray values() As Object)
+        Dim c As Data.OleDb.OleDbConnection = Archive()
         Dim cmd As New Data.OleDb.OleDbCommand With {.Connection = c, .CommandText = statement}
         For Each v In values
             cmd.Parameters.AddWithValue("?", v)
@@ -162,8 +168,7 @@ Public Module Ui
 
     ''' <summary>The named column of each row a query gives, as text.</summary>
     Public Function Column(ByVal statement As String, ByVal name As String) As String()
-        Dim c As New Data.OleDb.OleDbConnection("Data Source=" & Path.Combine(Program, "Data", "moviedata.mdb"))
-        c.Open()
+        Dim c As Data.OleDb.OleDbConnection = Archive()
         Dim cmd As New Data.OleDb.OleDbCommand With {.Connection = c, .CommandText = statement}
         Dim r = cmd.ExecuteReader()
         Dim rows As New List(Of String)
