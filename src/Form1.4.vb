@@ -261,7 +261,7 @@ Partial Public Class Form1
                 Dim Adet() As String = Split(mi.Get_(StreamKind.Visual, 0, "Duration/String3", InfoKind.Text, InfoKind.Name) & vbCrLf, ":")
                 If UBound(Adet) > 1 Then
                     Sure = (Int(Adet(0)) * 60) + Int(Adet(1))
-                    If Int(Adet(2)) > 50 Then Sure = Sure + 1
+                    If Val(Adet(2)) > 50 Then Sure = Sure + 1
                 Else
                     Sure = 0
                 End If

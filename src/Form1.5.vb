@@ -233,6 +233,9 @@ Partial Public Class Form1
         End If
         lst_movie.ListViewItemSorter = New clsListviewSorter(e.Column, newSortingOrder)
         lst_movie.Sort()
+        ' A sorter left on the list re-sorts it on every Items.Add, while VideoListesi fills each
+        ' new row by its index.
+        lst_movie.ListViewItemSorter = Nothing
 
    End Sub
 
@@ -383,9 +386,9 @@ Partial Public Class Form1
    Private Sub btn_yurut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_yurut.Click
       If lst_movie.SelectedItems.Count > 0 Then
          ' Plays only if the stored path exists. Process.Start opens it with the program
-         ' associated with its file type; elsewhere than Windows, xdg-open does that.
+         ' associated with its file type.
          If File.Exists(lst_movie_files.Items.Item(0).Text) Then
-            If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & lst_movie_files.Items.Item(0).Text & """") Else Process.Start(lst_movie_files.Items.Item(0).Text)
+            Ac(lst_movie_files.Items.Item(0).Text)
          End If
       End If
    End Sub

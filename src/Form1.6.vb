@@ -22,8 +22,8 @@ Partial Public Class Form1
             frm_browsing.ListView1.Enabled = False
             frm_browsing.PictureBox1.Image = pic_movie.Image
 
-            ' The subitem layout depends on the view. In "Detay" the name is at 2 and the id at
-            ' 13. Otherwise subitem 0 holds a multi-line caption and the id is at 11.
+            ' The subitem layout depends on the view. In "Detay" the name is at 2. Otherwise
+            ' subitem 0 holds a multi-line caption. The id is at 13 in both.
             If Gorunum = "Detay" Then
 
                 frm_browsing.txt_movie_name.Text = lst_movie.SelectedItems(0).SubItems(2).Text
@@ -34,7 +34,7 @@ Partial Public Class Form1
                 ' Line breaks in the caption are shown as "-" so it fits on one line.
                 frm_browsing.txt_movie_name.Text = Replace(lst_movie.SelectedItems(0).SubItems(0).Text, vbCrLf, "-")
                 frm_browsing.ListView1.Items.Add(Replace(lst_movie.SelectedItems(0).SubItems(0).Text, vbCrLf, "-"))
-                frm_browsing.WebBrowser1.Navigate("http://www.imdb.com/title/tt" & lst_movie.SelectedItems(0).SubItems(11).Text & "/")
+                frm_browsing.WebBrowser1.Navigate("http://www.imdb.com/title/tt" & lst_movie.SelectedItems(0).SubItems(13).Text & "/")
 
             End If
 
@@ -184,6 +184,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub mnu_dosyadan_ekle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_dosyadan_ekle.Click
+        ElleEkle = False
         DosyadanEkle()
     End Sub
 
@@ -200,6 +201,7 @@ Partial Public Class Form1
         If txt_movie_record_id.Text <> "" Then
             btn_kaydet.Enabled = True
             mnu_kaydet.Enabled = True
+            btn_icerik_temizle.Enabled = True
             DuzenlemeAc()
         End If
 
@@ -425,8 +427,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Return commits and Escape cancels. Both only set bCancelEdit and hide the box, and hiding it
-    ''' takes focus away so that LostFocus applies the result.
+    ''' Return commits and Escape cancels. Both only set bCancelEdit, hide the box and move the
+    ''' focus to the list, so that LostFocus applies the result. (Windows moves the focus when the
+    ''' box is hidden; Mono doesn't.)
     ''' </summary>
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
 
@@ -436,10 +439,12 @@ Partial Public Class Form1
                 bCancelEdit = False
                 e.Handled = True
                 TextBox1.Hide()
+                lst_cast.Focus()
             Case ChrW(Keys.Escape)
                 bCancelEdit = True
                 e.Handled = True
                 TextBox1.Hide()
+                lst_cast.Focus()
         End Select
 
     End Sub

@@ -64,13 +64,13 @@ Partial Public Class Form1
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
 
         ' The id is stored without the "tt" prefix, so the prefix is added here.
-        If txt_imdb_id.Text <> "" Then If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & "http://www.imdb.com/title/tt" & txt_imdb_id.Text & "/" & """") Else System.Diagnostics.Process.Start("http://www.imdb.com/title/tt" & txt_imdb_id.Text & "/")
+        If txt_imdb_id.Text <> "" Then Ac("http://www.imdb.com/title/tt" & txt_imdb_id.Text & "/")
 
     End Sub
 
 
     Private Sub mnu_yurut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_yurut.Click
-        If File.Exists(lst_movie_files.Items(0).Text) Then If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & lst_movie_files.Items(0).Text & """") Else System.Diagnostics.Process.Start(lst_movie_files.Items(0).Text)
+        If File.Exists(lst_movie_files.Items(0).Text) Then Ac(lst_movie_files.Items(0).Text)
     End Sub
 
 

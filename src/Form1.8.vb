@@ -11,7 +11,7 @@ Partial Public Class Form1
             AramaMetni = AramaMetni & "+" & Parcalar(i)
         Next
 
-        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & "http://www.eksisozluk.com/show.asp?t=" + AramaMetni & """") Else Process.Start("http://www.eksisozluk.com/show.asp?t=" + AramaMetni)
+        Ac("http://www.eksisozluk.com/show.asp?t=" + AramaMetni)
     End Sub
 
     Private Sub mnu_kategori_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_kategori.Click

@@ -33,6 +33,14 @@ Module SabitlerModul
 
 	End Function
 
+	''' <summary>
+	''' Opens a file, an address or a mail link with the program the desktop gives it: Process.Start
+	''' does that on Windows, xdg-open elsewhere.
+	''' </summary>
+	Public Sub Ac(ByVal Hedef As String)
+		If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & Hedef & """") Else Process.Start(Hedef)
+	End Sub
+
 	Public Sub DisableSound()
 		Dim media As String = "%SystemRoot%\Media\"
 		' Only 5.x with minor above 0, and 6.x, are handled; others change nothing.

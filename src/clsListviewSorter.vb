@@ -1,5 +1,5 @@
 ''' <summary>
-''' Orders list rows by the text of one column; numbers are compared by value.
+''' Orders list rows by the text of one column; numbers, and durations in minutes, are compared by value.
 ''' </summary>
 Public Class clsListviewSorter
     Implements IComparer
@@ -13,8 +13,8 @@ Public Class clsListviewSorter
     End Sub
 
     Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
-        Dim a As String = CType(x, ListViewItem).SubItems(Sutun).Text
-        Dim b As String = CType(y, ListViewItem).SubItems(Sutun).Text
+        Dim a As String = Text.RegularExpressions.Regex.Replace(CType(x, ListViewItem).SubItems(Sutun).Text, " dak$", "")
+        Dim b As String = Text.RegularExpressions.Regex.Replace(CType(y, ListViewItem).SubItems(Sutun).Text, " dak$", "")
         Dim Sonuc As Integer
         If IsNumeric(a) AndAlso IsNumeric(b) Then
             Sonuc = CDbl(a).CompareTo(CDbl(b))

@@ -11,11 +11,11 @@ Public Class frm_about
     End Sub
 
     Private Sub lbl_iletisim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_iletisim.Click
-        ' This opens the default mail client for the contact address (through xdg-open outside Windows).
-        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & "mailto:gelistirici@example.com" & """") Else Process.Start("mailto:gelistirici@example.com")
+        ' This opens the default mail client for the contact address.
+        Ac("mailto:gelistirici@example.com")
     End Sub
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
-        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & "https://www.facebook.com/example" & """") Else Process.Start("https://www.facebook.com/example")
+        Ac("https://www.facebook.com/example")
     End Sub
 End Class

@@ -146,7 +146,7 @@ Public Class frm_toplu_aktar
         Suresi = Split(Ses.Get_(StreamKind.Visual, 0, "Duration/String3", InfoKind.Text, InfoKind.Name), ":")
         If UBound(Suresi) > 1 Then
             Dakika = Int(Suresi(0)) * 60 + Int(Suresi(1))
-            If Int(Suresi(2)) > 50 Then
+            If Val(Suresi(2)) > 50 Then
                 Dakika += 1
             End If
         Else

@@ -18,12 +18,16 @@ End Enum
 Public Class mediainfo
     Private Declare Function MediaInfoA_New Lib "libmediainfo.so.0" () As IntPtr
     Private Declare Function MediaInfoA_Open Lib "libmediainfo.so.0" (ByVal Handle As IntPtr, ByVal FileName() As Byte) As IntPtr
+    Private Declare Function MediaInfoA_Option Lib "libmediainfo.so.0" (ByVal Handle As IntPtr, ByVal [Option]() As Byte, ByVal Value() As Byte) As IntPtr
     Private Declare Function MediaInfoA_Get Lib "libmediainfo.so.0" (ByVal Handle As IntPtr, ByVal StreamKind As IntPtr, ByVal StreamNumber As IntPtr, ByVal Parameter() As Byte, ByVal KindOfInfo As IntPtr, ByVal KindOfSearch As IntPtr) As IntPtr
 
     Private ReadOnly Handle As IntPtr
 
     Public Sub New()
         Handle = MediaInfoA_New()
+        ' The library reads file names in the C library's locale, which is "C" unless the machine
+        ' has the one LANG names: UTF-8 lets a name with Turkish letters open.
+        MediaInfoA_Option(Handle, Utf8("setlocale_LC_CTYPE"), Utf8("C.UTF-8"))
     End Sub
 
     Public Function Open(ByVal FileName As String) As Integer

@@ -53,10 +53,13 @@ Public Class ArchiveTests
     End Sub
 
     <Fact>
-    Public Sub Search_with_enter_matches_names_people_type_and_a_numeric_id()
+    Public Sub Search_with_enter_matches_names_people_type_and_a_numeric_id_in_the_turkish_alphabet()
         Ui.Run(Sub()
                    ThreeFilms()
+                   AddFilm("0", "Cicek Abbas", "Çiçek Abbas")
+                   AddFilm("0", "Amelie", "amélie")
                    Main.Show()
+                   Assert.Equal({"Amelie", "Cicek Abbas", "Star Wars: Episode V", "The Matrix", "Pulp Fiction"}, Names())
                    Dim search = Sub(text As String)
                                     Main.txt_search.Text = text
                                     Handler(Main, "txt_search_KeyPress", Main.txt_search, New KeyPressEventArgs(Chr(13)))
@@ -73,9 +76,13 @@ Public Class ArchiveTests
                    Assert.Equal({"Pulp Fiction"}, Names())
                    search("Imparator'un")
                    Assert.Equal({"Star Wars: Episode V"}, Names())
+                   search("çiçek")
+                   Assert.Equal({"Cicek Abbas"}, Names())
+                   search("AMÉLIE")
+                   Assert.Equal({"Amelie"}, Names())
                    search("")
-                   Assert.Equal(3, Names().Length)
-                   Assert.Equal("3 adet kayıt listelendi", Main.lbl_comment.Text)
+                   Assert.Equal(5, Names().Length)
+                   Assert.Equal("5 adet kayıt listelendi", Main.lbl_comment.Text)
                End Sub)
     End Sub
 
@@ -98,9 +105,10 @@ Public Class ArchiveTests
     End Sub
 
     <Fact>
-    Public Sub A_column_click_sorts_up_then_down_and_marks_the_header()
+    Public Sub A_column_click_sorts_up_then_down_and_marks_the_header_and_later_listings_keep_their_cells()
         Ui.Run(Sub()
                    ThreeFilms()
+                   Sql("update tblMovies set movie_time=length(movie_turkish_name)")
                    Main.Show()
                    Dim header As String = Main.lst_movie.Columns(2).Text
                    Handler(Main, "lst_movie_ColumnClick", Main.lst_movie, New ColumnClickEventArgs(2))
@@ -111,6 +119,12 @@ Public Class ArchiveTests
                    Assert.Equal("< " & header, Main.lst_movie.Columns(2).Text)
                    Handler(Main, "lst_movie_ColumnClick", Main.lst_movie, New ColumnClickEventArgs(7))
                    Assert.Equal(header, Main.lst_movie.Columns(2).Text)
+                   Handler(Main, "lst_movie_ColumnClick", Main.lst_movie, New ColumnClickEventArgs(8))
+                   Assert.Equal({"6 dak", "10 dak", "19 dak"}, Main.lst_movie.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(8).Text))
+                   Handler(Main, "txt_search_KeyPress", Main.txt_search, New KeyPressEventArgs(Chr(13)))
+                   Assert.Equal({"Star Wars: Episode V|0080684|19 dak", "The Matrix|0133093|6 dak", "Pulp Fiction|0110912|10 dak"}, Main.lst_movie.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text & "|" & i.SubItems(13).Text & "|" & i.SubItems(8).Text))
+                   Handler(Main, "lst_movie_ColumnClick", Main.lst_movie, New ColumnClickEventArgs(8))
+                   Assert.Equal({"19 dak", "10 dak", "6 dak"}, Main.lst_movie.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(8).Text))
                End Sub)
     End Sub
 
@@ -136,7 +150,7 @@ Public Class ArchiveTests
     End Sub
 
     <Fact>
-    Public Sub Edit_and_save_update_the_row_and_a_bad_date_saves_nothing()
+    Public Sub Edit_and_save_update_the_row_and_the_cast_and_a_bad_date_saves_nothing()
         Ui.Run(Sub()
                    ThreeFilms()
                    Main.Show()
@@ -148,6 +162,11 @@ Public Class ArchiveTests
                    Main.txt_yonetmen.Text = "The Wachowskis"
                    Main.cmb_type.SelectedIndex = 2
                    Main.lst_cast.Items(0).Text = "Keanu C. Reeves"
+                   Dim role As Rectangle = Main.lst_cast.Items(0).SubItems(1).Bounds
+                   Handler(Main, "lst_cast_MouseDoubleClick", Main.lst_cast, New MouseEventArgs(MouseButtons.Left, 2, role.X + 2, role.Y + 2, 0))
+                   Main.TextBox1.Text = "Thomas Anderson"
+                   Handler(Main, "TextBox1_KeyPress", Main.TextBox1, New KeyPressEventArgs(ChrW(Keys.Return)))
+                   Assert.Equal("Thomas Anderson", Main.lst_cast.Items(0).SubItems(1).Text)
                    Main.txt_vizyon_tarihi.Text = "31.03.1999"
                    Main.txt_yil.Text = "99"
                    Answer()
@@ -165,6 +184,7 @@ Public Class ArchiveTests
                    Assert.Equal("The Wachowskis", Main.txt_yonetmen.Text)
                    Assert.Equal("1999", Main.txt_yil.Text)
                    Assert.Equal("Keanu C. Reeves", Main.lst_cast.Items(0).Text)
+                   Assert.Equal("Thomas Anderson", Main.lst_cast.Items(0).SubItems(1).Text)
                    Assert.Equal("Belgesel", Main.cmb_type.Text)
                    Main.btn_duzenle.PerformClick()
                    Main.btn_icerik_temizle.PerformClick()

@@ -55,7 +55,8 @@ Public Module Ui
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebServer.exe")
         Dim server As Process = Process.Start(New ProcessStartInfo("mono", String.Format("{0} --port {1} --surum {2}", exe, port, newest)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         server.StandardOutput.ReadLine()
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() server.Kill()
+        ' xunit runs the tests in an application domain of their own, unloaded when the run ends.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() server.Kill()
         Return port
     End Function
 
@@ -212,12 +213,12 @@ Public Module Ui
         End Try
     End Function
 
-    ''' <summary>A copy of the small video shipped under media/, under the given name, in a new folder.</summary>
-    Public Function Video(ByVal name As String, Optional ByVal folder As String = Nothing) As String
+    ''' <summary>A copy of a small video shipped under media/ (56 s, with sound; short.mp4: 75 s, no sound), under the given name, in a new folder.</summary>
+    Public Function Video(ByVal name As String, Optional ByVal folder As String = Nothing, Optional ByVal source As String = "sample.avi") As String
         folder = If(folder, Path.Combine(Path.GetTempPath(), "zendetra-" & Guid.NewGuid().ToString("N")))
         Directory.CreateDirectory(folder)
         Dim file As String = Path.Combine(folder, name)
-        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "media", "sample.avi"), file)
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "media", source), file)
         Return file
     End Function
 

@@ -6,16 +6,16 @@ Public Class VideoFileTests
         Ui.Run(Sub()
                    AddFilm("0110912", "Pulp Fiction", "Ucuz Roman")
                    Main.Show()
-                   Dim file As String = Video("Yüzüklerin.Efendisi'nin.Dönüşü.avi")
+                   ' 75 s: the 15 seconds past the minute don't round up.
+                   Dim file As String = Video("Yüzüklerin.Efendisi'nin.Dönüşü.mp4", source:="short.mp4")
                    AnswerFile(Main.OpenFileDialog1, file)
                    Main.btn_elle_tanimla.PerformClick()
                    Dim info As String = Main.txt_movie_info.Text
-                   Assert.Contains("Dosya Boyutu : 83,61 KB", info)
+                   Assert.Contains("Dosya Boyutu : 1,96 KB", info)
                    Assert.Contains("Türü : MPEG-4 Visual", info)
                    Assert.Contains("Çözünürlük : 32x24", info)
                    Assert.Contains("FPS : 1.000", info)
-                   Assert.Contains("Format : MPEG Audio", info)
-                   Assert.Contains("Süre : 56 s", info)
+                   Assert.Contains("Süre : 1 min 15 s", info)
                    Assert.Equal(Zendetra.GetMd5.getMD5Hash(file), Main.txt_md5.Text)
                    Assert.Equal(file, Main.lst_movie_files.Items(0).Text)
                    Assert.Equal("Yuzuklerin Efendisi'nin Donusu", Main.txt_orijinal_isim.Text)
@@ -35,9 +35,11 @@ Public Class VideoFileTests
     End Sub
 
     <Fact>
-    Public Sub Dosyadan_ekle_reads_the_file_and_opens_the_search_window()
+    Public Sub Dosyadan_ekle_after_a_cancelled_elle_tanimla_reads_the_file_and_opens_the_search_window()
         Ui.Run(Sub()
                    Main.Show()
+                   Answer(DialogResult.Cancel)
+                   Main.btn_elle_tanimla.PerformClick()
                    Dim file As String = Video("The.Matrix.avi")
                    AnswerFile(Main.OpenFileDialog1, file)
                    Main.mnu_dosyadan_ekle.PerformClick()
@@ -54,7 +56,7 @@ Public Class VideoFileTests
     Public Sub Klasorden_ekle_lists_video_files_below_a_folder_and_imports_the_checked_ones_once()
         Ui.Run(Sub()
                    Dim folder As String = Path.GetDirectoryName(Video("Heat.avi"))
-                   Video("ALIEN.AVI", Path.Combine(folder, "alt"))
+                   Video("ALIEN.MP4", Path.Combine(folder, "alt"), "short.mp4")
                    IO.File.WriteAllText(Path.Combine(folder, "notlar.txt"), "")
                    Main.Show()
                    Dim scan = Function(opener As ToolStripItem) As Zendetra.frm_toplu_aktar
@@ -72,7 +74,7 @@ Public Class VideoFileTests
                                    End Sub
                    Dim toplu = scan(Main.btn_klasor_ekle)
                    Assert.Equal("2 adet dosya bulundu", toplu.lbl_comment.Text)
-                   Assert.Equal({Path.Combine(folder, "Heat.avi"), Path.Combine(folder, "alt", "ALIEN.AVI")}, toplu.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+                   Assert.Equal({Path.Combine(folder, "Heat.avi"), Path.Combine(folder, "alt", "ALIEN.MP4")}, toplu.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
                    Answer()
                    toplu.btn_secilekleri_aktar.PerformClick()
                    Assert.Equal("Hiçbir dosya aktarım için seçilmedi!", Messages.Last())
@@ -88,6 +90,8 @@ Public Class VideoFileTests
                    Assert.Equal("1 dak", Main.txt_sure.Text)
                    Assert.Contains("Türü : MPEG-4 Visual", Main.txt_movie_info.Text)
                    Assert.Equal(Path.Combine(folder, "Heat.avi"), Main.lst_movie_files.Items(0).Text)
+                   Main.lst_movie.Items(0).Selected = True
+                   Assert.Equal("1 dak", Main.txt_sure.Text)
 
                    importAll(scan(Main.mnu_klasorden_ekle))
                    Assert.StartsWith("0 adet kayıt aktarıldı", Messages.Last())

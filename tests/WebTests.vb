@@ -49,10 +49,15 @@ Public Class WebTests
         Ui.Run(Sub()
                    AddFilm("0133093", "The Matrix", "Matrix")
                    Main.Show()
+                   ' The first pass from the Vitrin view, the second from the Detay view.
+                   Main.mnu_vitrin.PerformClick()
                    For pass As Integer = 1 To 2
+                       Main.lst_movie.Items(0).Selected = True
                        Main.mnu_bilgileri_guncelle.PerformClick()
                        Dim b = Browsing
                        Assert.True(WaitFor(Function() b.IsDisposed))
+                       Assert.Equal({"1999"}, Column("select movie_year from tblMovies", "movie_year"))
+                       If pass = 1 Then Main.mnu_detayli_liste.PerformClick()
                    Next
                    Dim row As ListViewItem = Main.lst_movie.SelectedItems(0)
                    Assert.Equal({"", "Film", "The Matrix", "Matrix", "Action | Sci-Fi | ", "Lana Wachowski", "Lilly Wachowski,Lana Wachowski,", "1999", "136 dak", "8,7", "1.234.567", "USA", "English", "0133093"}, row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray())

@@ -13,6 +13,8 @@ Namespace System.Data.OleDb
 
         Shared Sub New()
             SqliteFunction.RegisterFunction(GetType(JetInt))
+            SqliteFunction.RegisterFunction(GetType(JetSira))
+            SqliteFunction.RegisterFunction(GetType(JetLike))
         End Sub
 
         ''' <summary>Only the Data Source part of a Jet connection string is read.</summary>
@@ -125,6 +127,40 @@ Namespace System.Data.OleDb
                 Return Math.Floor(sayi).ToString(Globalization.CultureInfo.InvariantCulture)
             End If
             Return Nothing
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' Jet's text order: without regard to case, in the alphabet of the current culture (in Turkish,
+    ''' Ç after C, İ after I, Ş after S). The archive's text columns are declared COLLATE NOCASE,
+    ''' which this replaces on every connection the stand-in opens.
+    ''' </summary>
+    <SqliteFunction(Name:="NOCASE", FuncType:=FunctionType.Collation)>
+    Friend Class JetSira
+        Inherits SqliteFunction
+
+        Public Overrides Function Compare(ByVal param1 As String, ByVal param2 As String) As Integer
+            Return String.Compare(param1, param2, Globalization.CultureInfo.CurrentCulture, Globalization.CompareOptions.IgnoreCase)
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' Jet's LIKE (with the % and _ wildcards that OLE DB uses), without regard to case in the
+    ''' current culture. The dotted and dotless i are taken as one letter, so that "çiçek" finds
+    ''' "Çiçek" and "AMÉLIE" finds "Amélie" in Turkish and in other cultures alike.
+    ''' </summary>
+    <SqliteFunction(Name:="like", Arguments:=2, FuncType:=FunctionType.Scalar)>
+    Friend Class JetLike
+        Inherits SqliteFunction
+
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            If TypeOf args(0) Is DBNull OrElse TypeOf args(1) Is DBNull Then Return Nothing
+            Dim desen As String = "^" & Regex.Escape(Katla(args(0))).Replace("%", ".*").Replace("_", ".") & "$"
+            Return If(Regex.IsMatch(Katla(args(1)), desen, RegexOptions.Singleline), 1, 0)
+        End Function
+
+        Private Shared Function Katla(ByVal deger As Object) As String
+            Return Convert.ToString(deger, Globalization.CultureInfo.InvariantCulture).ToUpper(Globalization.CultureInfo.CurrentCulture).Replace("İ"c, "I"c)
         End Function
     End Class
 

@@ -136,7 +136,7 @@ Module Program
     End Function
 
     Private Function ImdbArama(ByVal q As String) As String
-        Dim Kelimeler = Sade(q).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+        Dim Kelimeler = Sade(q).Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)
         Dim Bulunan = Katalog.Elements("film").Where(Function(f) Kelimeler.Length > 0 AndAlso Kelimeler.All(Function(k) Sade(f.<isim>.Value).Contains(k))).ToList()
         Dim b As New StringBuilder("<html><head><meta name=""title"" content=""Find - IMDb""><title>Find - IMDb</title></head><body>" & vbLf)
         If Bulunan.Count = 0 Then
