@@ -41,6 +41,8 @@ Partial Public Class Form1
     Sub VideoListesi()
 
         Dim i As Integer
+        ' The index of the row whose movie_id is SonEklenenID; -1 while no row has it.
+        Dim Secilen As Integer = -1
 
         Musait = False
 
@@ -76,7 +78,7 @@ Partial Public Class Form1
             If SonEklenenID <> Nothing Then
 
                 If Int(SonEklenenID) = Int(rdr("movie_id")) Then
-                    SonEklenenID = i
+                    Secilen = i
                 End If
 
             End If
@@ -158,8 +160,8 @@ Partial Public Class Form1
         If SonEklenenID <> Nothing Then
 
             Try
-                lst_movie.Items(SonEklenenID).Selected = True
-                lst_movie.Items(SonEklenenID).EnsureVisible()
+                lst_movie.Items(Secilen).Selected = True
+                lst_movie.Items(Secilen).EnsureVisible()
             Catch ex As Exception
 
             End Try
@@ -196,7 +198,7 @@ Partial Public Class Form1
         Dim Alanadi As String
 
         Dim isimler() As String
-        Dim Sure, AltToplam As Integer
+        Dim Sure As Integer, AltToplam As Long
         Dim MovieBilgileri As New GetMovieInfo.VideoInfo
         Dim txt As String
         ss = OpenFileDialog1.OpenFile()
@@ -250,7 +252,7 @@ Partial Public Class Form1
             If ElleEkle = False Then
                 Dim sonuc As String
                 For i As Integer = 0 To UBound(isimler)
-                    sonuc = sonuc + isimler(i) + "+"
+                    sonuc = sonuc + Uri.EscapeDataString(isimler(i)) + "+"
                 Next
                 GetMovieInfo.URLYon = "Search"
                 frm_browsing.Show()
@@ -270,6 +272,7 @@ Partial Public Class Form1
                 txt_turkce_isim.Text = Alanadi
                 txt_sure.Text = Sure & " dak"
             End If
+            mi.Close()
 
             lst_movie_files.Items.Clear()
             lst_movie_files.Items.Add(OpenFileDialog1.FileName.ToString())

@@ -137,9 +137,9 @@ Partial Public Class Form1
             For i = 0 To lst_cast.Items.Count - 1
                Cast = Cast & lst_cast.Items.Item(i).Text & ";" & lst_cast.Items.Item(i).SubItems.Item(1).Text & ","
             Next
-            ' Sure is an Integer, so the stripped duration must convert to a number. An empty
-            ' field is first turned into "0 dak", which gives 0.
-            If txt_sure.Text = "" Then
+            ' Sure is an Integer, so the stripped duration must convert to a number. An empty or
+            ' non-numeric field is first turned into "0 dak", which gives 0.
+            If IsNumeric(Trim(Replace(txt_sure.Text, "dak", ""))) = False Then
                txt_sure.Text = "0 dak"
             End If
             Sure = Trim(Replace(txt_sure.Text, "dak", ""))
@@ -325,12 +325,12 @@ Partial Public Class Form1
                 For j = 0 To UBound(Cast)
                     Dim Kisi() As String = Split(Cast(j), ";")
                     ' Entries without a ";" are skipped. The empty piece after the trailing "," is
-                    ' one of them.
+                    ' one of them. ks counts only the rows added.
                     If UBound(Kisi) > 0 Then
                         lst_cast.Items.Add(Kisi(0))
                         lst_cast.Items(ks).SubItems.Add(Kisi(1))
+                        ks = ks + 1
                     End If
-                    ks = ks + 1
                 Next
                 lst_movie_files.Items.Clear()
                 lst_movie_files.Items.Add(Replace(Kayit.Item("movie_file").ToString, "´", "'"))

@@ -42,8 +42,8 @@ Partial Public Class Form1
             If Gorunum = "Detay" Then
                 ArananKisim = lst_movie.SelectedItems(0).SubItems(2).Text
             Else
-                ' Takes the caption from its first line break onward.
-                ArananKisim = Mid(lst_movie.SelectedItems(0).SubItems(0).Text, InStr(lst_movie.SelectedItems(0).SubItems(0).Text, vbCrLf))
+                ' Takes the caption after its first line break, or the whole caption without one.
+                ArananKisim = Mid(lst_movie.SelectedItems(0).SubItems(0).Text, InStr(lst_movie.SelectedItems(0).SubItems(0).Text, vbCrLf) + 1).Trim()
             End If
 
             ' Dots become spaces and ´ turns back into an apostrophe before the name is sent to
@@ -52,10 +52,10 @@ Partial Public Class Form1
             ArananKisim = Replace(StringModul.TurkcetoEnglish(ArananKisim), "´", "'")
             sTmp = Split(ArananKisim, " ")
 
-            ' Words are joined with "+" for the query string, leaving a trailing "+". "The.Matrix"
-            ' becomes "The+Matrix+".
+            ' Words are escaped and joined with "+" for the query string, leaving a trailing "+".
+            ' "The.Matrix" becomes "The+Matrix+".
             For I = 0 To UBound(sTmp)
-                ArananIsim = ArananIsim & sTmp(I) & "+"
+                ArananIsim = ArananIsim & Uri.EscapeDataString(sTmp(I)) & "+"
             Next
 
             URLYon = "Search"
@@ -317,7 +317,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Writes runs divided by wickets into subitem 4. For example, 1234 / 56 = 22.0357, shown as
-    ''' "22.04".
+    ''' "22.04". No wickets gives "0.00".
     ''' </summary>
     Private Sub CalculateAverage()
 
@@ -329,7 +329,7 @@ Partial Public Class Form1
 
             Dim Wickets As Integer = CInt(li.SubItems(3).Text)
 
-            dblAverage = CDec(CDbl(Runs) / CDbl(Wickets))
+            If Wickets <> 0 Then dblAverage = CDec(CDbl(Runs) / CDbl(Wickets)) Else dblAverage = 0
 
             li.SubItems(4).Text = dblAverage.ToString("#,###0.00")
 

@@ -54,12 +54,12 @@ Partial Public Class Form1
 
     Private Sub mnu_isim_ile_guncelle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_isim_ile_guncelle.Click
         Dim Baslik As String
-        ' This needs a selected item. Outside "Detay", the title is taken from the first line
-        ' break onward, so the text must contain vbCrLf.
+        ' This needs a selected item. Outside "Detay", the title is taken after the first line
+        ' break, or is the whole text without one.
         If Gorunum = "Detay" Then
             Baslik = lst_movie.SelectedItems.Item(0).SubItems(2).Text
         Else
-            Baslik = Mid(lst_movie.SelectedItems.Item(0).SubItems(0).Text, InStr(lst_movie.SelectedItems.Item(0).SubItems(0).Text, vbCrLf))
+            Baslik = Mid(lst_movie.SelectedItems.Item(0).SubItems(0).Text, InStr(lst_movie.SelectedItems.Item(0).SubItems(0).Text, vbCrLf) + 1).Trim()
         End If
 
         Baslik = Replace(TurkcetoEnglish(Baslik), ".", " ")

@@ -47,6 +47,7 @@ Module GetMovieInfo
 				infoToReturn.videoWidth = videoSize.Width
 				infoToReturn.videoHeight = videoSize.Height
 				infoToReturn.videoDuration = video.Duration
+				video.Dispose()
 				If fps > 0 Then
 					infoToReturn.videoFps = 1 / fps
 				Else

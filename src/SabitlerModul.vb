@@ -54,6 +54,7 @@ Module SabitlerModul
 		' An empty default value silences the navigation click; throws if this key is absent.
 		Dim sound As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("AppEvents\Schemes\Apps\Explorer\Navigating\.Current", True)
 		sound.SetValue(Nothing, "", Microsoft.Win32.RegistryValueKind.ExpandString)
+		sound.Close()
 	End Sub
 
 
@@ -69,6 +70,7 @@ Module SabitlerModul
 		Dim sound As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("AppEvents\Schemes\Apps\Explorer\Navigating\.Current", True)
 		' Stored as ExpandString so %SystemRoot% is expanded when the sound is read.
 		sound.SetValue(Nothing, media, Microsoft.Win32.RegistryValueKind.ExpandString)
+		sound.Close()
 	End Sub
 
 End Module

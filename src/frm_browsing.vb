@@ -58,9 +58,9 @@ Public Class frm_browsing
         PictureBox1.Visible = False
         Form1.lst_cast.Items.Clear()
 
-        ' Everything below searches only the text from character 201016 onward. The page must be
-        ' longer than 201016 characters, or the length argument goes negative and Mid raises.
-        IMDBMoviePage = Mid(WebBrowser1.DocumentText, 201016, Len(WebBrowser1.DocumentText) - 201016)
+        ' Everything below searches only the text from character 201016 onward, or the whole page
+        ' when it is not that long.
+        IMDBMoviePage = Mid(WebBrowser1.DocumentText, If(Len(WebBrowser1.DocumentText) > 201016, 201016, 1))
         Dim KullanicininTipti() As String = Split(WebBrowser1.Url.ToString, "/", -1, CompareMethod.Binary)
 
         ' When "/year/" is absent, InStr returns 0 and Mid reads characters 6 to 9 of the page.
@@ -382,9 +382,10 @@ Public Class frm_browsing
     End Sub
 
     ''' <summary>
-    ''' These are separate Ifs, not ElseIf. If a handler changes URLYon (IMDBSearchResult sets
-    ''' "Info", IMDBReadInfo sets "TurkceInfo"), the later checks run in this same call, against the
-    ''' document that just finished loading. A search that found nothing has already hidden the
+    ''' The search and the film page are separate Ifs: when IMDBSearchResult sets "Info", the film
+    ''' page check runs in this same call, against the document that just finished loading. The
+    ''' subtitle step is an ElseIf: IMDBReadInfo sets "TurkceInfo" and navigates, and
+    ''' TurkceAltyaziOrg waits for that page. A search that found nothing has already hidden the
     ''' loading label, and its status stays.
     ''' </summary>
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
@@ -397,9 +398,7 @@ Public Class frm_browsing
 
             If GetMovieInfo.URLYon = "Info" Then
                 Call IMDBReadInfo()
-            End If
-
-            If GetMovieInfo.URLYon = "TurkceInfo" Then
+            ElseIf GetMovieInfo.URLYon = "TurkceInfo" Then
                 Call TurkceAltyaziOrg()
             End If
 
@@ -427,10 +426,10 @@ Public Class frm_browsing
 
         Dim i As Integer
         For i = 0 To UBound(FilmAdiString)
-            imdbAramaKriter = imdbAramaKriter & FilmAdiString(i) & "+"
+            imdbAramaKriter = imdbAramaKriter & Uri.EscapeDataString(FilmAdiString(i)) & "+"
         Next
-        ' Spaces become "+", with one always left at the end. For example, "The Matrix" becomes
-        ' "The+Matrix+".
+        ' Words are escaped and spaces become "+", with one always left at the end. For example,
+        ' "The Matrix" becomes "The+Matrix+".
         WebBrowser1.Navigate("http://www.imdb.com/find?q=" & imdbAramaKriter & "&s=all")
     End Sub
 
@@ -462,11 +461,11 @@ Public Class frm_browsing
     ''' Image.FromFile keeps the file open while the image is in use.
     ''' </summary>
     Sub DownloadImage(ByVal ImageLink As String, ByVal ImageFileName As String)
-        Dim WebClient1 As New System.Net.WebClient()
-        If IO.File.Exists(Application.StartupPath & "\Images\" & ImageFileName) = False Then
-            WebClient1.DownloadFile(ImageLink, Application.StartupPath & "\Images\" & ImageFileName)
-            WebClient1.Dispose()
-        End If
+        Using WebClient1 As New System.Net.WebClient()
+            If IO.File.Exists(Application.StartupPath & "\Images\" & ImageFileName) = False Then
+                WebClient1.DownloadFile(ImageLink, Application.StartupPath & "\Images\" & ImageFileName)
+            End If
+        End Using
         Form1.pic_movie.Image = Image.FromFile((Application.StartupPath & "\Images\" & ImageFileName).Replace("\", IO.Path.DirectorySeparatorChar))
     End Sub
 

@@ -6,9 +6,8 @@ Public Class frm_toplu_aktar
     Dim Bulunan As Integer
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' If the dialog is cancelled, SelectedPath keeps its previous value, so the last folder is
-        ' scanned again.
-        fBrowser.ShowDialog()
+        ' A cancelled dialog leaves the list as it is.
+        If fBrowser.ShowDialog() <> DialogResult.OK Then Exit Sub
         ListView1.Items.Clear()
         ' Only the found-file count is reset here. Aktarilan is left alone because it belongs to
         ' the import run.
@@ -109,7 +108,7 @@ Public Class frm_toplu_aktar
     End Sub
 
     Public Sub FilmKaydet(ByVal FilmDosyasi As String)
-        Dim Dosya_MB As Integer
+        Dim Dosya_MB As Long
         Dim Videoinfo As New GetMovieInfo.VideoInfo
         Dim Ses As New mediainfo
         Ses.Open(FilmDosyasi)
@@ -118,9 +117,8 @@ Public Class frm_toplu_aktar
         Dim Dakika As Integer
         Try
             Dim Dosya As New FileInfo(FilmDosyasi)
-            ' This holds the size in bytes. CInt overflows above 2,147,483,647 bytes, so for
-            ' example a 3 GB file lands in the Catch and is recorded as 0.
-            Dosya_MB = CInt(Dosya.Length.ToString())
+            ' This holds the size in bytes.
+            Dosya_MB = CLng(Dosya.Length.ToString())
         Catch Ex As Exception
             Dosya_MB = 0
         End Try
@@ -144,6 +142,7 @@ Public Class frm_toplu_aktar
         ' Example: "01:45:52" splits into three parts, giving 1*60+45 = 105 minutes. Seconds above
         ' 50 round up to 106. Fewer than three parts gives 0.
         Suresi = Split(Ses.Get_(StreamKind.Visual, 0, "Duration/String3", InfoKind.Text, InfoKind.Name), ":")
+        Ses.Close()
         If UBound(Suresi) > 1 Then
             Dakika = Int(Suresi(0)) * 60 + Int(Suresi(1))
             If Val(Suresi(2)) > 50 Then
@@ -202,6 +201,8 @@ Public Class frm_toplu_aktar
             MsgBox("Hiçbir dosya aktarım için seçilmedi!", MsgBoxStyle.Information, "Seçim Yapılmadı")
             Exit Sub
         End If
+        ' Off until the form closes, so a second click can't start the import again.
+        btn_secilekleri_aktar.Enabled = False
         lbl_loading.Visible = True
         lbl_comment.Text = "Kayıtlar aktarılıyor..."
         Dim i As Integer

@@ -8,6 +8,10 @@ Namespace Global.Microsoft.DirectX.AudioVideoPlayback
             bilgi.Open(fileName)
         End Sub
 
+        Public Sub Dispose()
+            bilgi.Close()
+        End Sub
+
         ''' <summary>Seconds.</summary>
         Public ReadOnly Property Duration As Double
             Get

@@ -19,6 +19,7 @@ Public Class mediainfo
     Private Declare Function MediaInfoA_New Lib "libmediainfo.so.0" () As IntPtr
     Private Declare Function MediaInfoA_Open Lib "libmediainfo.so.0" (ByVal Handle As IntPtr, ByVal FileName() As Byte) As IntPtr
     Private Declare Function MediaInfoA_Option Lib "libmediainfo.so.0" (ByVal Handle As IntPtr, ByVal [Option]() As Byte, ByVal Value() As Byte) As IntPtr
+    Private Declare Sub MediaInfoA_Close Lib "libmediainfo.so.0" (ByVal Handle As IntPtr)
     Private Declare Function MediaInfoA_Get Lib "libmediainfo.so.0" (ByVal Handle As IntPtr, ByVal StreamKind As IntPtr, ByVal StreamNumber As IntPtr, ByVal Parameter() As Byte, ByVal KindOfInfo As IntPtr, ByVal KindOfSearch As IntPtr) As IntPtr
 
     Private ReadOnly Handle As IntPtr
@@ -33,6 +34,10 @@ Public Class mediainfo
     Public Function Open(ByVal FileName As String) As Integer
         Return CInt(MediaInfoA_Open(Handle, Utf8(FileName)))
     End Function
+
+    Public Sub Close()
+        MediaInfoA_Close(Handle)
+    End Sub
 
     Public Function Get_(ByVal StreamKind As StreamKind, ByVal StreamNumber As Integer, ByVal Parameter As String, ByVal KindOfInfo As InfoKind, ByVal KindOfSearch As InfoKind) As String
         Dim sonuc As IntPtr = MediaInfoA_Get(Handle, CType(StreamKind, IntPtr), CType(StreamNumber, IntPtr), Utf8(Parameter), CType(KindOfInfo, IntPtr), CType(KindOfSearch, IntPtr))

@@ -2,7 +2,7 @@
 Public Class ArchiveTests
 
     Private Shared Sub ThreeFilms()
-        AddFilm("0133093", "The Matrix", "Matrix", "Action | Sci-Fi |", "Lana Wachowski", "/films/matrix.avi", "Keanu Reeves;Neo,Carrie-Anne Moss;Trinity,")
+        AddFilm("0133093", "The Matrix", "Matrix", "Action | Sci-Fi |", "Lana Wachowski", "/films/matrix.avi", "Keanu Reeves;Neo, The One,Carrie-Anne Moss;Trinity,")
         AddFilm("0110912", "Pulp Fiction", "Ucuz Roman", "Crime | Drama |", "Quentin Tarantino", "/films/pulp.avi", "John Travolta;Vincent Vega,")
         AddFilm("0080684", "Star Wars: Episode V", "Imparator´un Donusu", "Action | Adventure |", "Irvin Kershner", "/films/sw.avi", "Mark Hamill;Luke Skywalker,")
     End Sub

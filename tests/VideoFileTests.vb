@@ -31,6 +31,21 @@ Public Class VideoFileTests
                    Assert.Equal("1 dak", added.SubItems(8).Text)
                    Assert.Equal("0167260", added.SubItems(13).Text)
                    Assert.Equal(file, Main.lst_movie_files.Items(0).Text)
+                   ' A file over 2 GB, and a duration typed as words: saved as 0.
+                   Dim big As String = Video("Zaman.Tuneli.avi")
+                   Using s As New FileStream(big, FileMode.Open)
+                       s.SetLength(3L << 30)
+                   End Using
+                   AnswerFile(Main.OpenFileDialog1, big)
+                   Main.btn_elle_tanimla.PerformClick()
+                   Assert.Contains("Dosya Boyutu : 3,00 GB", Main.txt_movie_info.Text)
+                   Main.txt_sure.Text = "yaklaşık iki saat"
+                   Main.txt_imdb_id.Text = "0113277"
+                   Main.txt_vizyon_tarihi.Text = "15.12.1995"
+                   Main.txt_yil.Text = "1995"
+                   Main.btn_kaydet.PerformClick()
+                   Assert.Equal("3 adet kayıt listelendi", Main.lbl_comment.Text)
+                   Assert.Equal("Zaman Tuneli|0 dak", Main.lst_movie.SelectedItems(0).SubItems(2).Text & "|" & Main.lst_movie.SelectedItems(0).SubItems(8).Text)
                End Sub)
     End Sub
 
@@ -56,6 +71,10 @@ Public Class VideoFileTests
     Public Sub Klasorden_ekle_lists_video_files_below_a_folder_and_imports_the_checked_ones_once()
         Ui.Run(Sub()
                    Dim folder As String = Path.GetDirectoryName(Video("Heat.avi"))
+                   ' Heat.avi grows past 2 GB.
+                   Using s As New FileStream(Path.Combine(folder, "Heat.avi"), FileMode.Open)
+                       s.SetLength(3L << 30)
+                   End Using
                    Video("ALIEN.MP4", Path.Combine(folder, "alt"), "short.mp4")
                    IO.File.WriteAllText(Path.Combine(folder, "notlar.txt"), "")
                    Main.Show()
@@ -89,6 +108,7 @@ Public Class VideoFileTests
                    Main.lst_movie.Items(1).Selected = True
                    Assert.Equal("1 dak", Main.txt_sure.Text)
                    Assert.Contains("Türü : MPEG-4 Visual", Main.txt_movie_info.Text)
+                   Assert.Contains("Dosya Boyutu : 3,00 GB", Main.txt_movie_info.Text)
                    Assert.Equal(Path.Combine(folder, "Heat.avi"), Main.lst_movie_files.Items(0).Text)
                    Main.lst_movie.Items(0).Selected = True
                    Assert.Equal("1 dak", Main.txt_sure.Text)

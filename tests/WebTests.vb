@@ -55,7 +55,11 @@ Public Class WebTests
                        Main.lst_movie.Items(0).Selected = True
                        Main.mnu_bilgileri_guncelle.PerformClick()
                        Dim b = Browsing
+                       ' The wait for the subtitle page starts only once that page has loaded.
+                       Dim early As Boolean = False
+                       AddHandler b.WebBrowser1.DocumentCompleted, Sub(s, e) early = early Or (e.Url.Host = "www.imdb.com" AndAlso b.tmr_bekle.Enabled)
                        Assert.True(WaitFor(Function() b.IsDisposed))
+                       Assert.False(early)
                        Assert.Equal({"1999"}, Column("select movie_year from tblMovies", "movie_year"))
                        If pass = 1 Then Main.mnu_detayli_liste.PerformClick()
                    Next
