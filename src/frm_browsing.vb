@@ -1,6 +1,4 @@
 Public Class frm_browsing
-    Dim FilmYili As String
-    Dim FilmAdi As String
     Dim FilmAdiString() As String
     Dim imdbAramaKriter As String
     Dim IMDBMoviePage As String
@@ -9,10 +7,8 @@ Public Class frm_browsing
     Dim TurkceKonu As String
     Dim MovieImage As String
     Dim BekleSure As Integer
-    Dim Images() As String
     Dim IMDBThumbnail As String
     Dim SIRA As Integer
-    Dim SecilenThumnail As String
 
     Private Sub frm_browsing_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         ' This is paired with DisableSound in the Load handler.
@@ -61,7 +57,7 @@ Public Class frm_browsing
         ' Everything below searches only the text from character 201016 onward, or the whole page
         ' when it is not that long.
         IMDBMoviePage = Mid(WebBrowser1.DocumentText, If(Len(WebBrowser1.DocumentText) > 201016, 201016, 1))
-        Dim KullanicininTipti() As String = Split(WebBrowser1.Url.ToString, "/", -1, CompareMethod.Binary)
+        Dim UrlParcalari() As String = Split(WebBrowser1.Url.ToString, "/", -1, CompareMethod.Binary)
 
         ' When "/year/" is absent, InStr returns 0 and Mid reads characters 6 to 9 of the page.
         ' The IsNumeric check rejects that. The fallback is IMDBYil, the last seven characters of
@@ -175,18 +171,18 @@ Public Class frm_browsing
 
         ' For "Null", or a block without links, Split returns a single element, the loop never
         ' runs, and the genre box is left empty.
-        Dim sString() As String = Split(Form1.txt_kategori.Text, "    >", -1, CompareMethod.Binary)
+        Dim TurParcalari() As String = Split(Form1.txt_kategori.Text, "    >", -1, CompareMethod.Binary)
         Dim z As Integer
-        Dim Toplama As String
-        For z = 1 To UBound(sString)
-            Toplama = Toplama + sString(z).Substring(0, InStr(sString(z), "</a>") - 1) & " | "
+        Dim Turler As String
+        For z = 1 To UBound(TurParcalari)
+            Turler = Turler + TurParcalari(z).Substring(0, InStr(TurParcalari(z), "</a>") - 1) & " | "
         Next
 
 
-        Form1.txt_kategori.Text = Toplama
+        Form1.txt_kategori.Text = Turler
 
 
-        Form1.txt_imdb_id.Text = Replace(KullanicininTipti(4), "tt", "")
+        Form1.txt_imdb_id.Text = Replace(UrlParcalari(4), "tt", "")
         Form1.txt_imdb_id.Text = Trim(Form1.txt_imdb_id.Text)
 
 
@@ -210,7 +206,7 @@ Public Class frm_browsing
 
 
         Dim DuzeltilmisFilm As String
-        Dim Yildizz As String
+        Dim SpanKismi As String
 
         If InStr(IMDBMoviePage, "itemprop=" & Chr(34) & "name" & Chr(34) & ">", CompareMethod.Binary) > 0 Then
             DuzeltilmisFilm = Mid(IMDBMoviePage, InStr(IMDBMoviePage, "itemprop=" & Chr(34) & "name" & Chr(34) & ">") + 17, InStr(IMDBMoviePage.Substring(InStr(IMDBMoviePage, "itemprop=" & Chr(34) & "name" & Chr(34) & ">")), "<span class=", CompareMethod.Binary) - 17)
@@ -222,11 +218,11 @@ Public Class frm_browsing
         Form1.txt_orijinal_isim.Text = Trim(ClearHTML(DuzeltilmisFilm))
 
         If InStr(Form1.txt_orijinal_isim.Text, "<span>", CompareMethod.Binary) > 0 Then
-            Yildizz = Mid(Form1.txt_orijinal_isim.Text, InStr(Form1.txt_orijinal_isim.Text, "<span>", CompareMethod.Binary), InStr(Form1.txt_orijinal_isim.Text, "<span>", CompareMethod.Binary) + 6)
+            SpanKismi = Mid(Form1.txt_orijinal_isim.Text, InStr(Form1.txt_orijinal_isim.Text, "<span>", CompareMethod.Binary), InStr(Form1.txt_orijinal_isim.Text, "<span>", CompareMethod.Binary) + 6)
 
         End If
 
-        DuzeltilmisFilm = Trim(ClearHTML(Replace(DuzeltilmisFilm, Yildizz, "")))
+        DuzeltilmisFilm = Trim(ClearHTML(Replace(DuzeltilmisFilm, SpanKismi, "")))
 
         Form1.txt_orijinal_isim.Text = DuzeltilmisFilm
 
@@ -239,42 +235,42 @@ Public Class frm_browsing
         txt_movie_name.ReadOnly = True
         Button1.Enabled = False
 
-        Dim KullaniciSecti() As String
+        Dim KarakterHucreleri() As String
         Dim j As Integer
-        Dim KullaniciString As Integer
+        Dim KarakterSira As Integer
 
         ' Element 0 is the text before the first character cell, so the loop starts at 1.
-        ' KullaniciString equals the number of rows already added, which makes it the index of the
+        ' KarakterSira equals the number of rows already added, which makes it the index of the
         ' row just added. A segment shorter than 200 characters makes Substring raise and ends the
         ' cast list at that row.
-        KullaniciSecti = Split(IMDBMoviePage, "<td class=" & Chr(34) & "character" & Chr(34) & ">", -1, CompareMethod.Binary)
+        KarakterHucreleri = Split(IMDBMoviePage, "<td class=" & Chr(34) & "character" & Chr(34) & ">", -1, CompareMethod.Binary)
 
-        For j = 1 To UBound(KullaniciSecti)
+        For j = 1 To UBound(KarakterHucreleri)
             Try
-                If InStr(KullaniciSecti(j).Substring(0, 200), "    >", CompareMethod.Binary) > 0 Then
-                    Form1.lst_cast.Items.Add(ClearHTML(Mid(KullaniciSecti(j), InStr(KullaniciSecti(j), "    >") + 5, InStr(KullaniciSecti(j).Substring(InStr(KullaniciSecti(j), "    >")), "</a>") - 5)))
+                If InStr(KarakterHucreleri(j).Substring(0, 200), "    >", CompareMethod.Binary) > 0 Then
+                    Form1.lst_cast.Items.Add(ClearHTML(Mid(KarakterHucreleri(j), InStr(KarakterHucreleri(j), "    >") + 5, InStr(KarakterHucreleri(j).Substring(InStr(KarakterHucreleri(j), "    >")), "</a>") - 5)))
                 Else
-                    Form1.lst_cast.Items.Add(ClearHTML(Mid(KullaniciSecti(j), InStr(KullaniciSecti(j), "<div>") + 5, InStr(KullaniciSecti(j).Substring(InStr(KullaniciSecti(j), "<div>")), "</div>") - 5)))
-                    Form1.lst_cast.Items(KullaniciString).Text = Replace(Form1.lst_cast.Items(KullaniciString).Text, Chr(10), "")
-                    Form1.lst_cast.Items(KullaniciString).Text = Replace(Form1.lst_cast.Items(KullaniciString).Text, " ", "")
-                    Form1.lst_cast.Items(KullaniciString).Text = Replace(Form1.lst_cast.Items(KullaniciString).Text, "&#x27;", "'")
+                    Form1.lst_cast.Items.Add(ClearHTML(Mid(KarakterHucreleri(j), InStr(KarakterHucreleri(j), "<div>") + 5, InStr(KarakterHucreleri(j).Substring(InStr(KarakterHucreleri(j), "<div>")), "</div>") - 5)))
+                    Form1.lst_cast.Items(KarakterSira).Text = Replace(Form1.lst_cast.Items(KarakterSira).Text, Chr(10), "")
+                    Form1.lst_cast.Items(KarakterSira).Text = Replace(Form1.lst_cast.Items(KarakterSira).Text, " ", "")
+                    Form1.lst_cast.Items(KarakterSira).Text = Replace(Form1.lst_cast.Items(KarakterSira).Text, "&#x27;", "'")
                 End If
             Catch ex As Exception
                 Exit For
             End Try
-            KullaniciString = KullaniciString + 1
+            KarakterSira = KarakterSira + 1
         Next
 
         Dim l As Integer
-        Dim CastSecti() As String
-        CastSecti = Split(IMDBMoviePage, "<td class=" & Chr(34) & "name" & Chr(34) & ">", -1, CompareMethod.Binary)
+        Dim IsimHucreleri() As String
+        IsimHucreleri = Split(IMDBMoviePage, "<td class=" & Chr(34) & "name" & Chr(34) & ">", -1, CompareMethod.Binary)
 
         ' Actor names are attached to rows by position. This assumes name cells come in the same
         ' order as character cells. When there are more names than rows, Items(l - 1) raises and
         ' the loop stops.
-        For l = 1 To UBound(CastSecti)
+        For l = 1 To UBound(IsimHucreleri)
             Try
-                Form1.lst_cast.Items(l - 1).SubItems.Add(ClearHTML(Mid(CastSecti(l), InStr(CastSecti(l), "    >") + 5, InStr(CastSecti(l).Substring(InStr(CastSecti(l), "    >")), "</a>") - 5)))
+                Form1.lst_cast.Items(l - 1).SubItems.Add(ClearHTML(Mid(IsimHucreleri(l), InStr(IsimHucreleri(l), "    >") + 5, InStr(IsimHucreleri(l).Substring(InStr(IsimHucreleri(l), "    >")), "</a>") - 5)))
             Catch ex As Exception
                 Exit For
             End Try
@@ -481,8 +477,8 @@ Public Class frm_browsing
             TurkceKonu = Mid(TurkceMoviePage, InStr(TurkceMoviePage, "<div class=" & Chr(34) & "ozet-goster" & Chr(34) & ">") + 25, InStr(TurkceMoviePage.Substring(InStr(TurkceMoviePage, "<div class=" & Chr(34) & "ozet-goster" & Chr(34) & ">")), "</div>", CompareMethod.Binary) - 25)
         End If
 
-        Dim turkcefilmile As String
-        turkcefilmile = Mid(TurkceMoviePage, InStr(TurkceMoviePage, "<h1 itemprop=" & Chr(34) & "name" & Chr(34) & ">") + 20, InStr(TurkceMoviePage.Substring(InStr(TurkceMoviePage, "<h1 itemprop=" & Chr(34) & "name" & Chr(34) & ">")), "<span>") - 20)
+        Dim TurkceIsim As String
+        TurkceIsim = Mid(TurkceMoviePage, InStr(TurkceMoviePage, "<h1 itemprop=" & Chr(34) & "name" & Chr(34) & ">") + 20, InStr(TurkceMoviePage.Substring(InStr(TurkceMoviePage, "<h1 itemprop=" & Chr(34) & "name" & Chr(34) & ">")), "<span>") - 20)
 
         TurkceKonu = Replace(TurkceKonu, Chr(60) & "br />", "")
         TurkceKonu = Replace(TurkceKonu, Chr(38) & "quot;", "")
@@ -491,11 +487,11 @@ Public Class frm_browsing
 
         ' A title longer than 250 characters is taken to be a failed match, and the typed name is
         ' used instead.
-        If Len(turkcefilmile) > 250 Then
-            turkcefilmile = txt_movie_name.Text
+        If Len(TurkceIsim) > 250 Then
+            TurkceIsim = txt_movie_name.Text
         End If
 
-        Form1.txt_turkce_isim.Text = turkcefilmile
+        Form1.txt_turkce_isim.Text = TurkceIsim
 
         If Len(MovieImage) > 150 Then
             MovieImage = "http://www.turkcealtyazi.org/film/images/" & Form1.txt_imdb_id.Text & ".jpg"
@@ -504,72 +500,70 @@ Public Class frm_browsing
 
         End If
 
-        Dim DivSec() As String
+        Dim AltyaziParcalari() As String
 
-        DivSec = Split(TurkceMoviePage, "/sub/", -1, CompareMethod.Binary)
+        AltyaziParcalari = Split(TurkceMoviePage, "/sub/", -1, CompareMethod.Binary)
         Dim i As Integer
-        Dim dil As String
-        Dim sd As String
-        Dim dil2() As String
-        Dim c As String
-        Dim a As String
-        Dim b As String
-        Dim yayinci As String
-        Dim ersubtitle As String
-        Dim PNG As String
+        Dim KisaBaslik As String
+        Dim BaslikKismi As String
+        Dim BaslikParcalari() As String
+        Dim UzunBaslik As String
+        Dim AltyaziLink As String
+        Dim KayitNo As String
+        Dim CDSayisi As String
+        Dim FPS As String
+        Dim DilBayragi As String
         Dim x As Integer
         Form1.lst_altyazilar.Items.Clear()
 
-        For i = 1 To UBound(DivSec)
-            sd = Mid(DivSec(i), InStr(DivSec(i), "title="), InStr(DivSec(i).Substring(InStr(DivSec(i), "title=")), "</strong>"))
-            dil2 = Split(sd, "<strong>", -1, CompareMethod.Binary)
-            c = dil2(0)
-            dil = dil2(1)
-            c = Replace(c, "title=" & Chr(34), "")
-            c = Replace(c, Chr(34) & ">", "")
+        For i = 1 To UBound(AltyaziParcalari)
+            BaslikKismi = Mid(AltyaziParcalari(i), InStr(AltyaziParcalari(i), "title="), InStr(AltyaziParcalari(i).Substring(InStr(AltyaziParcalari(i), "title=")), "</strong>"))
+            BaslikParcalari = Split(BaslikKismi, "<strong>", -1, CompareMethod.Binary)
+            UzunBaslik = BaslikParcalari(0)
+            KisaBaslik = BaslikParcalari(1)
+            UzunBaslik = Replace(UzunBaslik, "title=" & Chr(34), "")
+            UzunBaslik = Replace(UzunBaslik, Chr(34) & ">", "")
 
             ' The link and the record id come from the text before title=. For a segment beginning
             ' 123/name.html" title=, title= is at position 16, Substring(1) finds it at 15, and
-            ' the length is 13. That gives "123/name.html" and, at the first "/", b = "123".
-            a = "http://www.turkcealtyazi.org/sub/" & Mid(DivSec(i), 1, InStr(DivSec(i).Substring(1), "title=") - 2)
-            b = Mid(DivSec(i), 1, InStr(DivSec(i).Substring(1), "title=") - 2)
-            b = Mid(b, 1, InStr(b, "/", CompareMethod.Binary) - 1)
+            ' the length is 13. That gives "123/name.html" and, at the first "/", KayitNo = "123".
+            AltyaziLink = "http://www.turkcealtyazi.org/sub/" & Mid(AltyaziParcalari(i), 1, InStr(AltyaziParcalari(i).Substring(1), "title=") - 2)
+            KayitNo = Mid(AltyaziParcalari(i), 1, InStr(AltyaziParcalari(i).Substring(1), "title=") - 2)
+            KayitNo = Mid(KayitNo, 1, InStr(KayitNo, "/", CompareMethod.Binary) - 1)
 
-            yayinci = Mid(DivSec(i), InStr(DivSec(i), "alcd") + 6, InStr(DivSec(i).Substring(InStr(DivSec(i), "alcd") + 6), "</div>"))
-            yayinci = Trim(Replace(yayinci, Chr(10), ""))
-            yayinci = Replace(yayinci, Chr(13), "")
-            yayinci = Replace(yayinci, Chr(9), "")
-            yayinci = Replace(yayinci, Chr(13) & Chr(10), "")
+            CDSayisi = Mid(AltyaziParcalari(i), InStr(AltyaziParcalari(i), "alcd") + 6, InStr(AltyaziParcalari(i).Substring(InStr(AltyaziParcalari(i), "alcd") + 6), "</div>"))
+            CDSayisi = Trim(Replace(CDSayisi, Chr(10), ""))
+            CDSayisi = Replace(CDSayisi, Chr(13), "")
+            CDSayisi = Replace(CDSayisi, Chr(9), "")
+            CDSayisi = Replace(CDSayisi, Chr(13) & Chr(10), "")
 
 
-            ersubtitle = "http://www.turkcealtyazi.org/sub/" & Mid(DivSec(i), 1, InStr(DivSec(i).Substring(1), "title=") - 2)
-            ersubtitle = Mid(DivSec(i), InStr(DivSec(i), "alfps") + 7, InStr(DivSec(i).Substring(InStr(DivSec(i), "alfps") + 7), "</div>"))
-            ersubtitle = Trim(Replace(ersubtitle, Chr(10), ""))
-            ersubtitle = Replace(ersubtitle, Chr(13), "")
-            ersubtitle = Replace(ersubtitle, Chr(9), "")
-            ersubtitle = Replace(ersubtitle, Chr(13) & Chr(10), "")
+            FPS = Mid(AltyaziParcalari(i), InStr(AltyaziParcalari(i), "alfps") + 7, InStr(AltyaziParcalari(i).Substring(InStr(AltyaziParcalari(i), "alfps") + 7), "</div>"))
+            FPS = Trim(Replace(FPS, Chr(10), ""))
+            FPS = Replace(FPS, Chr(13), "")
+            FPS = Replace(FPS, Chr(9), "")
+            FPS = Replace(FPS, Chr(13) & Chr(10), "")
 
-            PNG = "http://www.turkcealtyazi.org/sub/" & Mid(DivSec(i), 1, InStr(DivSec(i).Substring(1), "title=") - 2)
-            PNG = Mid(DivSec(i), InStr(DivSec(i), "aldil") + 20, InStr(DivSec(i).Substring(InStr(DivSec(i), "aldil") + 20), "</span>") - 2)
-            PNG = Trim(Replace(PNG, Chr(10), ""))
-            PNG = Replace(PNG, Chr(13), "")
-            PNG = Replace(PNG, Chr(9), "")
-            PNG = Replace(PNG, Chr(13) & Chr(10), "")
+            DilBayragi = Mid(AltyaziParcalari(i), InStr(AltyaziParcalari(i), "aldil") + 20, InStr(AltyaziParcalari(i).Substring(InStr(AltyaziParcalari(i), "aldil") + 20), "</span>") - 2)
+            DilBayragi = Trim(Replace(DilBayragi, Chr(10), ""))
+            DilBayragi = Replace(DilBayragi, Chr(13), "")
+            DilBayragi = Replace(DilBayragi, Chr(9), "")
+            DilBayragi = Replace(DilBayragi, Chr(13) & Chr(10), "")
 
-            If c <> "" Then
-                Form1.lst_altyazilar.Items.Add(ClearHTML(c))
+            If UzunBaslik <> "" Then
+                Form1.lst_altyazilar.Items.Add(ClearHTML(UzunBaslik))
             Else
-                Form1.lst_altyazilar.Items.Add(ClearHTML(dil))
+                Form1.lst_altyazilar.Items.Add(ClearHTML(KisaBaslik))
             End If
 
             ' The list is cleared before the loop and exactly one row is added per pass, so x is
             ' always the index of the row just added.
-            Form1.lst_altyazilar.Items(x).SubItems.Add(yayinci)
-            Form1.lst_altyazilar.Items(x).SubItems.Add(ClearHTML(ersubtitle))
-            Form1.lst_altyazilar.Items(x).SubItems.Add(ClearHTML(b))
-            Form1.lst_altyazilar.Items(x).ToolTipText = ClearHTML(c)
-            Form1.lst_altyazilar.Items(x).Tag = ClearHTML(a)
-            Form1.lst_altyazilar.Items(x).ImageKey = PNG
+            Form1.lst_altyazilar.Items(x).SubItems.Add(CDSayisi)
+            Form1.lst_altyazilar.Items(x).SubItems.Add(ClearHTML(FPS))
+            Form1.lst_altyazilar.Items(x).SubItems.Add(ClearHTML(KayitNo))
+            Form1.lst_altyazilar.Items(x).ToolTipText = ClearHTML(UzunBaslik)
+            Form1.lst_altyazilar.Items(x).Tag = ClearHTML(AltyaziLink)
+            Form1.lst_altyazilar.Items(x).ImageKey = DilBayragi
 
             ' A row is inserted only when no row with the same movie id and record id exists, so
             ' repeated runs add no duplicates. A non-numeric id makes CLng raise, which shows a
@@ -578,7 +572,7 @@ Public Class frm_browsing
                 Cmd.CommandText = "select count(*) as TOTAL from tblSubtitles where subtitle_movie_id=? and subtitle_record_id=?"
                 Cmd.Parameters.Clear()
                 Cmd.Parameters.AddWithValue("subtitle_movie_id", CLng(Form1.txt_movie_record_id.Text))
-                Cmd.Parameters.AddWithValue("subtitle_record_id", CLng(b))
+                Cmd.Parameters.AddWithValue("subtitle_record_id", CLng(KayitNo))
                 Dim Rdr As OleDb.OleDbDataReader
                 Rdr = Cmd.ExecuteReader
                 Rdr.Read()
@@ -586,13 +580,13 @@ Public Class frm_browsing
                     Cmd2.CommandText = "insert into tblSubtitles(subtitle_movie_id,subtitle_record_id,subtitle_title,subtitle_long_title,subtitle_cd,subtitle_fps,subtitle_language,subtitle_url) values(?,?,?,?,?,?,?,?)"
                     Cmd2.Parameters.Clear()
                     Cmd2.Parameters.AddWithValue("subtitle_movie_id", CLng(ClearHTML(Form1.txt_movie_record_id.Text)))
-                    Cmd2.Parameters.AddWithValue("subtitle_record_id", CLng(b))
-                    Cmd2.Parameters.AddWithValue("subtitle_title", ClearHTML(dil))
-                    Cmd2.Parameters.AddWithValue("subtitle_long_title", ClearHTML(c))
-                    Cmd2.Parameters.AddWithValue("subtitle_cd", ClearHTML(yayinci))
-                    Cmd2.Parameters.AddWithValue("subtitle_fps", ClearHTML(ersubtitle))
-                    Cmd2.Parameters.AddWithValue("subtitle_language", ClearHTML(PNG))
-                    Cmd2.Parameters.AddWithValue("subtitle_url", ClearHTML(a))
+                    Cmd2.Parameters.AddWithValue("subtitle_record_id", CLng(KayitNo))
+                    Cmd2.Parameters.AddWithValue("subtitle_title", ClearHTML(KisaBaslik))
+                    Cmd2.Parameters.AddWithValue("subtitle_long_title", ClearHTML(UzunBaslik))
+                    Cmd2.Parameters.AddWithValue("subtitle_cd", ClearHTML(CDSayisi))
+                    Cmd2.Parameters.AddWithValue("subtitle_fps", ClearHTML(FPS))
+                    Cmd2.Parameters.AddWithValue("subtitle_language", ClearHTML(DilBayragi))
+                    Cmd2.Parameters.AddWithValue("subtitle_url", ClearHTML(AltyaziLink))
                     Cmd2.ExecuteNonQuery()
                     Cmd2.Parameters.Clear()
                 End If
