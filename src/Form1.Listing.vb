@@ -195,11 +195,10 @@ Partial Public Class Form1
     End Sub
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         Dim ss As System.IO.Stream
-        Dim Alanadi As String
+        Dim FilmAdi As String
 
         Dim isimler() As String
-        Dim Sure As Integer, AltToplam As Long
-        Dim MovieBilgileri As New GetMovieInfo.VideoInfo
+        Dim Sure As Integer, DosyaBoyutu As Long
         Dim txt As String
         ss = OpenFileDialog1.OpenFile()
         If (Not (ss) Is Nothing) Then
@@ -208,18 +207,17 @@ Partial Public Class Form1
 
             Dim mi As New mediainfo
 
-            txt_md5.Text = GetMd5.getMD5Hash(OpenFileDialog1.FileName.ToString())
-            mi.Open(OpenFileDialog1.FileName.ToString())
+            txt_md5.Text = GetMd5.getMD5Hash(OpenFileDialog1.FileName)
+            mi.Open(OpenFileDialog1.FileName)
             Try
-                Dim FileAtt As New System.IO.FileInfo(OpenFileDialog1.FileName.ToString())
-                Dim longFileLength As Long = FileAtt.Length
-                AltToplam = longFileLength.ToString()
+                Dim FileAtt As New System.IO.FileInfo(OpenFileDialog1.FileName)
+                DosyaBoyutu = FileAtt.Length
             Catch ex As Exception
-                AltToplam = 0
+                DosyaBoyutu = 0
             End Try
 
             txt = txt + "-------- Video --------" & vbCrLf
-            txt = txt + "Dosya Boyutu : " + StringModul.FormatFileSize(AltToplam) & vbCrLf
+            txt = txt + "Dosya Boyutu : " + StringModul.FormatFileSize(DosyaBoyutu) & vbCrLf
             txt = txt + "Türü : " + mi.Get_(StreamKind.Visual, 0, "Format", InfoKind.Text, InfoKind.Name) & vbCrLf
             txt = txt + "Codec : " + mi.Get_(StreamKind.Visual, 0, "CodecID", InfoKind.Text, InfoKind.Name) & vbCrLf
             txt = txt + "Bitrate : " + mi.Get_(StreamKind.Visual, 0, "BitRate/String", InfoKind.Text, InfoKind.Name) & vbCrLf
@@ -237,11 +235,11 @@ Partial Public Class Form1
             txt = txt + "Bitrate : " + mi.Get_(StreamKind.Audio, 0, "BitRate/String", InfoKind.Text, InfoKind.Name) & vbCrLf
 
 
-            Alanadi = Mid(GetMovieInfo.GetDuration(OpenFileDialog1.FileName.ToString(), 0), 1, Len(GetMovieInfo.GetDuration(OpenFileDialog1.FileName.ToString(), 0)) - 4)
-            Alanadi = Replace(StringModul.TurkcetoEnglish(Alanadi), ".", " ")
+            FilmAdi = Mid(GetMovieInfo.GetDuration(OpenFileDialog1.FileName, 0), 1, Len(GetMovieInfo.GetDuration(OpenFileDialog1.FileName, 0)) - 4)
+            FilmAdi = Replace(StringModul.TurkcetoEnglish(FilmAdi), ".", " ")
 
-            frm_browsing.txt_movie_name.Text = Alanadi
-            isimler = Split(Alanadi, " ")
+            frm_browsing.txt_movie_name.Text = FilmAdi
+            isimler = Split(FilmAdi, " ")
 
 
             txt_movie_info.Text = txt
@@ -260,22 +258,22 @@ Partial Public Class Form1
             Else
 
 
-                Dim Adet() As String = Split(mi.Get_(StreamKind.Visual, 0, "Duration/String3", InfoKind.Text, InfoKind.Name) & vbCrLf, ":")
-                If UBound(Adet) > 1 Then
-                    Sure = (Int(Adet(0)) * 60) + Int(Adet(1))
-                    If Val(Adet(2)) > 50 Then Sure = Sure + 1
+                Dim SureParcalari() As String = Split(mi.Get_(StreamKind.Visual, 0, "Duration/String3", InfoKind.Text, InfoKind.Name) & vbCrLf, ":")
+                If UBound(SureParcalari) > 1 Then
+                    Sure = (Int(SureParcalari(0)) * 60) + Int(SureParcalari(1))
+                    If Val(SureParcalari(2)) > 50 Then Sure = Sure + 1
                 Else
                     Sure = 0
                 End If
 
-                txt_orijinal_isim.Text = Alanadi
-                txt_turkce_isim.Text = Alanadi
+                txt_orijinal_isim.Text = FilmAdi
+                txt_turkce_isim.Text = FilmAdi
                 txt_sure.Text = Sure & " dak"
             End If
             mi.Close()
 
             lst_movie_files.Items.Clear()
-            lst_movie_files.Items.Add(OpenFileDialog1.FileName.ToString())
+            lst_movie_files.Items.Add(OpenFileDialog1.FileName)
             ElleEkle = False
 
 

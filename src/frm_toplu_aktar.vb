@@ -61,8 +61,7 @@ Public Class frm_toplu_aktar
 
     Private Sub ProcessFile(ByVal path As String)
         Try
-            Dim file1 As New IO.FileInfo(path)
-            If GetExtension(path) = True Then
+            If IsVideoFile(path) = True Then
                 ListView1.Items.Add(path)
                 Bulunan += 1
             End If
@@ -80,13 +79,13 @@ Public Class frm_toplu_aktar
         lst_dosya.Width = ListView1.Width - 20
     End Sub
 
-    Function GetExtension(ByVal DosyaAdi As String) As Boolean
+    Function IsVideoFile(ByVal DosyaAdi As String) As Boolean
         Dim Uzanti As String = Path.GetExtension(DosyaAdi)
-        Dim Dosya As String = TurkcetoEnglish(LCase(Uzanti))
+        Dim SadeUzanti As String = TurkcetoEnglish(LCase(Uzanti))
         Dim BulunanDosya As Boolean
         ' LCase follows the current culture, so the lowered extension is passed through
         ' TurkcetoEnglish before being compared.
-        If Dosya = ".avi" Or Dosya = ".ts" Or Dosya = ".og" Or Dosya = ".ogm" Or Dosya = ".ogg" Or Dosya = ".divx" Or Dosya = ".wmv" Or Dosya = ".mpg" Or Dosya = ".mov" Or Dosya = ".dat" Or Dosya = ".vob" Or Dosya = ".asf" Or Dosya = ".rm" Or Dosya = ".ra" Or Dosya = ".rmvb" Or Dosya = ".flv" Or Dosya = ".mpeg" Or Dosya = ".mkv" Or Dosya = ".mp4" Or Dosya = ".vob" Then
+        If SadeUzanti = ".avi" Or SadeUzanti = ".ts" Or SadeUzanti = ".og" Or SadeUzanti = ".ogm" Or SadeUzanti = ".ogg" Or SadeUzanti = ".divx" Or SadeUzanti = ".wmv" Or SadeUzanti = ".mpg" Or SadeUzanti = ".mov" Or SadeUzanti = ".dat" Or SadeUzanti = ".vob" Or SadeUzanti = ".asf" Or SadeUzanti = ".rm" Or SadeUzanti = ".ra" Or SadeUzanti = ".rmvb" Or SadeUzanti = ".flv" Or SadeUzanti = ".mpeg" Or SadeUzanti = ".mkv" Or SadeUzanti = ".mp4" Or SadeUzanti = ".vob" Then
             BulunanDosya = True
         End If
         lbl_loading.Visible = True
@@ -108,41 +107,40 @@ Public Class frm_toplu_aktar
     End Sub
 
     Public Sub FilmKaydet(ByVal FilmDosyasi As String)
-        Dim Dosya_MB As Long
-        Dim Videoinfo As New GetMovieInfo.VideoInfo
-        Dim Ses As New mediainfo
-        Ses.Open(FilmDosyasi)
-        Dim MovieDetails, Video As String
+        Dim DosyaBoyutu As Long
+        Dim mi As New mediainfo
+        mi.Open(FilmDosyasi)
+        Dim Video As String
         Dim Suresi() As String
         Dim Dakika As Integer
         Try
             Dim Dosya As New FileInfo(FilmDosyasi)
             ' This holds the size in bytes.
-            Dosya_MB = CLng(Dosya.Length.ToString())
+            DosyaBoyutu = Dosya.Length
         Catch Ex As Exception
-            Dosya_MB = 0
+            DosyaBoyutu = 0
         End Try
         Video += "-------- Video --------" & vbCrLf
-        Video += "Dosya Boyutu : " & FormatFileSize(Dosya_MB) & vbCrLf
-        Video += "Türü : " & Ses.Get_(StreamKind.Visual, 0, "Format", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "Codec : " & Ses.Get_(StreamKind.Visual, 0, "CodecID", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "Bitrate : " & Ses.Get_(StreamKind.Visual, 0, "BitRate/String", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "Görüntü Oranı : " & Ses.Get_(StreamKind.Visual, 0, "AspectRatio", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "Görüntü Oranı 2 : " & Ses.Get_(StreamKind.Visual, 0, "DisplayAspectRatio/String", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "Süre : " & Ses.Get_(StreamKind.Visual, 0, "Duration/String", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "Çözünürlük : " & Ses.Get_(StreamKind.Visual, 0, "Width", InfoKind.Text, InfoKind.Name) & "x" & Ses.Get_(StreamKind.Visual, 0, "Height", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "FPS : " & Ses.Get_(StreamKind.Visual, 0, "FrameRate", InfoKind.Text, InfoKind.Name) & vbCrLf & vbCrLf
+        Video += "Dosya Boyutu : " & FormatFileSize(DosyaBoyutu) & vbCrLf
+        Video += "Türü : " & mi.Get_(StreamKind.Visual, 0, "Format", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Codec : " & mi.Get_(StreamKind.Visual, 0, "CodecID", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Bitrate : " & mi.Get_(StreamKind.Visual, 0, "BitRate/String", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Görüntü Oranı : " & mi.Get_(StreamKind.Visual, 0, "AspectRatio", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Görüntü Oranı 2 : " & mi.Get_(StreamKind.Visual, 0, "DisplayAspectRatio/String", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Süre : " & mi.Get_(StreamKind.Visual, 0, "Duration/String", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Çözünürlük : " & mi.Get_(StreamKind.Visual, 0, "Width", InfoKind.Text, InfoKind.Name) & "x" & mi.Get_(StreamKind.Visual, 0, "Height", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "FPS : " & mi.Get_(StreamKind.Visual, 0, "FrameRate", InfoKind.Text, InfoKind.Name) & vbCrLf & vbCrLf
         Video += "-------- Ses --------" & vbCrLf
-        Video += "Format : " & Ses.Get_(StreamKind.Audio, 0, "Format", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "Codec : " & Ses.Get_(StreamKind.Audio, 0, "Codec", InfoKind.Text, InfoKind.Name) & vbCrLf
-        Video += "Bitrate : " & Ses.Get_(StreamKind.Audio, 0, "BitRate/String", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Format : " & mi.Get_(StreamKind.Audio, 0, "Format", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Codec : " & mi.Get_(StreamKind.Audio, 0, "Codec", InfoKind.Text, InfoKind.Name) & vbCrLf
+        Video += "Bitrate : " & mi.Get_(StreamKind.Audio, 0, "BitRate/String", InfoKind.Text, InfoKind.Name) & vbCrLf
         ' FilmEkle reads the details back from this text box, so it must be filled before any
         ' insert.
         Form1.txt_movie_info.Text = Video
         ' Example: "01:45:52" splits into three parts, giving 1*60+45 = 105 minutes. Seconds above
         ' 50 round up to 106. Fewer than three parts gives 0.
-        Suresi = Split(Ses.Get_(StreamKind.Visual, 0, "Duration/String3", InfoKind.Text, InfoKind.Name), ":")
-        Ses.Close()
+        Suresi = Split(mi.Get_(StreamKind.Visual, 0, "Duration/String3", InfoKind.Text, InfoKind.Name), ":")
+        mi.Close()
         If UBound(Suresi) > 1 Then
             Dakika = Int(Suresi(0)) * 60 + Int(Suresi(1))
             If Val(Suresi(2)) > 50 Then
