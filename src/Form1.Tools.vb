@@ -5,10 +5,6 @@ Imports ICSharpCode.SharpZipLib.Zip
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Global Değişkenler"
-
-#End Region
-
     Private Sub mnu_excelden_veri_aktar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_excelden_veri_aktar.Click
         Try
             If MsgBox("Seçilen Excel tablosundaki veriler veritabanına kaydedilecek onaylıyor musunuz?", vbQuestion + vbYesNo, "Veriler kaydedilsin mi?") = vbNo Then Exit Sub
@@ -16,10 +12,7 @@ Partial Public Class Form1
             ExcelTransfer.TransferFromExcel()
 
 
-            Dim DikkatIslem As Boolean = True
-
             Dim geciciSayac As Integer = 1
-            geciciSayac = 1
             Dim i As Integer
 
             For i = 0 To DataGridView1.RowCount - 1
@@ -76,11 +69,11 @@ Partial Public Class Form1
 
     Private Sub mnu_veri_yedekle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_veri_yedekle.Click 'Backup db
         Dim d As New DirectoryInfo(Application.StartupPath & "\Images\")
-        Dim subDir As FileInfo() = d.GetFiles
+        Dim ImageFiles As FileInfo() = d.GetFiles
         Dim ImageFile As FileInfo
 
         Dim ImageFolder As String = Application.StartupPath & "\Images\"
-        Dim DBFolder As String = Application.StartupPath & "\Data\moviedata.mdb"
+        Dim DBFile As String = Application.StartupPath & "\Data\moviedata.mdb"
 
         ' The connection is closed so the database file is not held open while it is copied into
         ' the archive. It is reopened once that entry is written, because the posters do not need
@@ -104,7 +97,7 @@ Partial Public Class Form1
 
             ' A VB array bound of 4096 gives 4097 bytes.
             Dim buffer(4096) As Byte
-            Dim strEntry As String = DBFolder
+            Dim strEntry As String = DBFile
             If File.Exists(strEntry) Then
                 Dim strFile As String
                 strFile = Path.GetFileName(strEntry)
@@ -115,7 +108,7 @@ Partial Public Class Form1
 
                 Dim objFileStream As FileStream
 
-                objFileStream = File.OpenRead(DBFolder)
+                objFileStream = File.OpenRead(DBFile)
                 ' Starts at 1 only to enter the loop. The final Read returns 0, and that
                 ' zero-length Write is harmless.
                 Dim intByteCount As Integer = 1
@@ -133,7 +126,7 @@ Partial Public Class Form1
             End If
 
             Cmd.Connection.Open()
-            For Each ImageFile In subDir
+            For Each ImageFile In ImageFiles
                 Dim strImageEntry As String = ImageFolder & ImageFile.Name
                 If File.Exists(strImageEntry) Then
                     Dim strFile As String
@@ -248,11 +241,11 @@ Partial Public Class Form1
 
             ' Only poster files remain in Temp once the database has been moved out. Each is
             ' renamed to .jpg whatever its extension, so "123.png" becomes Images\123.jpg.
-            Dim geciciImageDosyaTaşı As String() = Directory.GetFiles(Application.StartupPath & "\Temp\")
-            Dim geciciImageDosyaTaşıTaşı As String
-            For Each geciciImageDosyaTaşıTaşı In geciciImageDosyaTaşı
+            Dim tasinacakDosyalar As String() = Directory.GetFiles(Application.StartupPath & "\Temp\")
+            Dim tasinacakDosya As String
+            For Each tasinacakDosya In tasinacakDosyalar
                 Try
-                    File.Move(geciciImageDosyaTaşıTaşı, Application.StartupPath & "\Images\" & Path.GetFileNameWithoutExtension(geciciImageDosyaTaşıTaşı) & ".jpg")
+                    File.Move(tasinacakDosya, Application.StartupPath & "\Images\" & Path.GetFileNameWithoutExtension(tasinacakDosya) & ".jpg")
                 Catch ex As Exception
 
                 End Try
@@ -389,10 +382,10 @@ Partial Public Class Form1
         ' navigation.
         If WebBrowser1.ReadyState = WebBrowserReadyState.Complete And AltYaziIndi = False Then
             AltYaziIndi = True
-            Dim NewUrl As String = WebBrowser1.DocumentText
+            Dim SayfaMetni As String = WebBrowser1.DocumentText
             ' The link is cut from the page text that follows "adres" and ends at "/>". A change
             ' in the page layout yields a wrong URL rather than an error.
-            Dim AltYaziLink As String = "http://www.turkcealtyazi.org/subs/down1/" & Mid(NewUrl, InStr(NewUrl, "adres") + 14, InStr(NewUrl.Substring(InStr(NewUrl, "adres") + 14), "/>") - 2)
+            Dim AltYaziLink As String = "http://www.turkcealtyazi.org/subs/down1/" & Mid(SayfaMetni, InStr(SayfaMetni, "adres") + 14, InStr(SayfaMetni.Substring(InStr(SayfaMetni, "adres") + 14), "/>") - 2)
             Try
                 ' The URL goes in as a parameter. The record id comes from the fourth column of
                 ' the subtitle list.
