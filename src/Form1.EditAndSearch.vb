@@ -8,7 +8,7 @@ Partial Public Class Form1
         Dim ArananKisim As String
 
         Dim ArananIsim As String
-        Dim sTmp() As String
+        Dim Parcalar() As String
         Dim I As Integer
 
         ' An id of "0" or an empty id means there is no IMDb id, so the film is looked up by name
@@ -50,12 +50,12 @@ Partial Public Class Form1
             ' IMDb.
             ArananKisim = Replace(StringModul.TurkcetoEnglish(ArananKisim), ".", " ")
             ArananKisim = Replace(StringModul.TurkcetoEnglish(ArananKisim), "´", "'")
-            sTmp = Split(ArananKisim, " ")
+            Parcalar = Split(ArananKisim, " ")
 
             ' Words are escaped and joined with "+" for the query string, leaving a trailing "+".
             ' "The.Matrix" becomes "The+Matrix+".
-            For I = 0 To UBound(sTmp)
-                ArananIsim = ArananIsim & Uri.EscapeDataString(sTmp(I)) & "+"
+            For I = 0 To UBound(Parcalar)
+                ArananIsim = ArananIsim & Uri.EscapeDataString(Parcalar(I)) & "+"
             Next
 
             URLYon = "Search"
@@ -219,7 +219,7 @@ Partial Public Class Form1
             lst_movie.Focus()
             ' Rnd returns a value from 0 up to but not including 1, so the index runs from 0 to
             ' Count - 1. With 5 items and Rnd = 0.99, 4.95 truncates to 4.
-            RandomIndex = CInt(Int((Rnd() * lst_movie.Items.Count) + 0))
+            RandomIndex = Int(Rnd() * lst_movie.Items.Count)
             If RandomIndex >= 0 Then lst_movie.Items(RandomIndex).Selected = True
             If RandomIndex >= 0 Then lst_movie.Items(RandomIndex).Focused = True
             lst_movie.Items(RandomIndex).EnsureVisible()
@@ -362,7 +362,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub LV_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lst_cast.KeyDown
+    Private Sub lst_cast_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lst_cast.KeyDown
         If lst_cast.SelectedItems.Count = 0 Then Exit Sub
 
         Select Case e.KeyCode

@@ -14,7 +14,7 @@ Partial Public Class Form1
    ''' </summary>
    Public Sub FilmKaydet()
       Dim Sure, i As Integer
-      Dim Kategori As OleDbDataReader
+      Dim Satir As OleDbDataReader
       Dim Cast As String = ""
       If IsNumeric(txt_imdb_id.Text) = True Then
          If txt_movie_record_id.Text <> "" Then
@@ -81,42 +81,42 @@ Partial Public Class Form1
                txt_movie_record_id.Text = lst_movie.SelectedItems.Item(0).Tag
                ' The subquery puts the tblTypes name for movie_category into the Kategori column.
                Cmd.CommandText = "select *,(select type_name from tblTypes where type_id=movie_category) as Kategori from tblMovies where movie_id=" & lst_movie.SelectedItems(0).Tag
-               Kategori = Cmd.ExecuteReader
-               Kategori.Read()
+               Satir = Cmd.ExecuteReader
+               Satir.Read()
                Try
                   ' In the "Detay" view, sub-item indexes 1 to 13 must match the column order of
                   ' the list. In the poster view only the two-line caption and sub-item 3 are
                   ' refreshed.
                   If Gorunum = "Detay" Then
-                     lst_movie.SelectedItems(0).SubItems(1).Text = Kategori.Item("Kategori").ToString
-                     lst_movie.SelectedItems(0).SubItems(2).Text = Kategori.Item("movie_original_name").ToString
-                     lst_movie.SelectedItems(0).SubItems(3).Text = Kategori.Item("movie_turkish_name").ToString
-                     lst_movie.SelectedItems(0).SubItems(4).Text = Kategori.Item("movie_type").ToString
-                     lst_movie.SelectedItems(0).SubItems(5).Text = Kategori.Item("movie_director").ToString
-                     lst_movie.SelectedItems(0).SubItems(6).Text = Kategori.Item("movie_script_writer").ToString
-                     lst_movie.SelectedItems(0).SubItems(7).Text = Kategori.Item("movie_year").ToString
-                     lst_movie.SelectedItems(0).SubItems(8).Text = Kategori.Item("movie_time").ToString & " dak"
-                     lst_movie.SelectedItems(0).SubItems(9).Text = Kategori.Item("movie_imdb_rate").ToString
-                     lst_movie.SelectedItems(0).SubItems(10).Text = FormatNumber(Kategori.Item("movie_imdb_rate_count").ToString, 0)
-                     lst_movie.SelectedItems(0).SubItems(11).Text = Kategori.Item("movie_country").ToString
-                     lst_movie.SelectedItems(0).SubItems(12).Text = Kategori.Item("movie_language").ToString
-                     lst_movie.SelectedItems(0).SubItems(13).Text = Kategori.Item("movie_imdb_id").ToString
+                     lst_movie.SelectedItems(0).SubItems(1).Text = Satir.Item("Kategori").ToString
+                     lst_movie.SelectedItems(0).SubItems(2).Text = Satir.Item("movie_original_name").ToString
+                     lst_movie.SelectedItems(0).SubItems(3).Text = Satir.Item("movie_turkish_name").ToString
+                     lst_movie.SelectedItems(0).SubItems(4).Text = Satir.Item("movie_type").ToString
+                     lst_movie.SelectedItems(0).SubItems(5).Text = Satir.Item("movie_director").ToString
+                     lst_movie.SelectedItems(0).SubItems(6).Text = Satir.Item("movie_script_writer").ToString
+                     lst_movie.SelectedItems(0).SubItems(7).Text = Satir.Item("movie_year").ToString
+                     lst_movie.SelectedItems(0).SubItems(8).Text = Satir.Item("movie_time").ToString & " dak"
+                     lst_movie.SelectedItems(0).SubItems(9).Text = Satir.Item("movie_imdb_rate").ToString
+                     lst_movie.SelectedItems(0).SubItems(10).Text = FormatNumber(Satir.Item("movie_imdb_rate_count").ToString, 0)
+                     lst_movie.SelectedItems(0).SubItems(11).Text = Satir.Item("movie_country").ToString
+                     lst_movie.SelectedItems(0).SubItems(12).Text = Satir.Item("movie_language").ToString
+                     lst_movie.SelectedItems(0).SubItems(13).Text = Satir.Item("movie_imdb_id").ToString
                      ' Index 0 is the NullIco placeholder. It stays unless an image with the row's
                      ' key is loaded.
                      lst_movie.SelectedItems(0).ImageIndex = 0
                      For Each Resim As String In img_movie.Images.Keys()
-                        If Resim = Kategori.Item("movie_image").ToString Then
-                           lst_movie.SelectedItems(0).ImageKey = Kategori.Item("movie_image").ToString
+                        If Resim = Satir.Item("movie_image").ToString Then
+                           lst_movie.SelectedItems(0).ImageKey = Satir.Item("movie_image").ToString
                            Exit For
                         End If
                      Next
                   Else
-                     lst_movie.SelectedItems(0).Text = Kategori.Item("movie_original_name").ToString & vbCrLf & Kategori.Item("movie_turkish_name").ToString
-                     lst_movie.SelectedItems(0).SubItems(3).Text = Kategori.Item("movie_turkish_name").ToString
+                     lst_movie.SelectedItems(0).Text = Satir.Item("movie_original_name").ToString & vbCrLf & Satir.Item("movie_turkish_name").ToString
+                     lst_movie.SelectedItems(0).SubItems(3).Text = Satir.Item("movie_turkish_name").ToString
                      lst_movie.SelectedItems(0).ImageIndex = 0
                      For Each Resim As String In img_movie.Images.Keys()
-                        If Resim = Kategori.Item("movie_image").ToString Then
-                           lst_movie.SelectedItems(0).ImageKey = Kategori.Item("movie_image").ToString
+                        If Resim = Satir.Item("movie_image").ToString Then
+                           lst_movie.SelectedItems(0).ImageKey = Satir.Item("movie_image").ToString
                            Exit For
                         End If
                      Next
@@ -125,7 +125,7 @@ Partial Public Class Form1
                End Try
                ' Closed outside the Try so the reader is released even when a field copy throws,
                ' before Cmd runs another command.
-               Kategori.Close()
+               Satir.Close()
             End If
             lst_movie.EndUpdate()
             If lst_movie.SelectedItems.Count > 0 Then

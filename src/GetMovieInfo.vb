@@ -38,9 +38,7 @@ Module GetMovieInfo
 				' AverageTimePerFrame is seconds per frame, so 0.04 gives 25 fps; zero stays 0.
 				Dim fps As Double = video.AverageTimePerFrame
 
-				Dim videoSize As New Size
-
-				videoSize = video.Size
+				Dim videoSize As Size = video.Size
 
 
 				Dim infoToReturn As New VideoInfo
