@@ -1,7 +1,5 @@
 Imports System.Data.OleDb
 Imports System.IO
-Imports System.Runtime.Remoting.Messaging
-Imports ICSharpCode.SharpZipLib
 
 
 Partial Public Class Form1

@@ -1,6 +1,5 @@
 Imports Microsoft.VisualBasic
 Imports System
-Imports System.Runtime.InteropServices
 
 Module GetMovieInfo
 

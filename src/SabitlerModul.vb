@@ -1,5 +1,4 @@
 Imports System.IO, System
-Imports System.IO.Compression
 
 Module SabitlerModul
 
