@@ -193,7 +193,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub mnu_kaydet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_kaydet.Click
-        FilmKaydet()
+        btn_kaydet_Click(sender, e)
 
     End Sub
 

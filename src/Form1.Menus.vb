@@ -36,6 +36,7 @@ Partial Public Class Form1
                 If e.ClickedItem.Text <> "" Then
                     ' Apostrophes are stored as "´", and the title update turns them back.
                     SearchText = Replace(e.ClickedItem.Text, "'", "´")
+                    SearchIMDBId = ""
                     VideoListesi()
                 Else
                     SearchText = ""

@@ -360,6 +360,8 @@ Partial Public Class Form1
             Loop
             Altyazi.Close()
         Else
+            btn_duzenle.Enabled = False
+            btn_sil.Enabled = False
             btn_yurut.Enabled = False
         End If
    End Sub

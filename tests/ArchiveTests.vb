@@ -92,6 +92,8 @@ Public Class ArchiveTests
                    ThreeFilms()
                    Main.Show()
                    Dim pick = Sub(text As String) Handler(Main, "mnu_kategori_DropDownItemClicked", Main.mnu_kategori, New ToolStripItemClickedEventArgs(Main.mnu_kategori.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = text)))
+                   Main.txt_search.Text = "0133093"
+                   Handler(Main, "txt_search_KeyPress", Main.txt_search, New KeyPressEventArgs(Chr(13)))
                    pick("Crime | Drama |")
                    Assert.Equal({"Pulp Fiction"}, Names())
                    pick("Tümü")
@@ -171,7 +173,9 @@ Public Class ArchiveTests
                    Main.txt_yil.Text = "99"
                    Answer()
                    Main.btn_kaydet.PerformClick()
-                   Assert.Equal({"Lütfen geçerli bir vizyon tarihi ve yılı giriniz!"}, Messages)
+                   Answer()
+                   Main.mnu_kaydet.PerformClick()
+                   Assert.Equal({"Lütfen geçerli bir vizyon tarihi ve yılı giriniz!", "Lütfen geçerli bir vizyon tarihi ve yılı giriniz!"}, Messages)
                    Main.txt_yil.Text = "1999"
                    Main.btn_kaydet.PerformClick()
                    Assert.Equal("Matris", Main.lst_movie.SelectedItems(0).SubItems(3).Text)
@@ -200,6 +204,16 @@ Public Class ArchiveTests
                    ThreeFilms()
                    File.WriteAllText(Path.Combine(Program, "Images", "0133093.jpg"), "x")
                    Main.Show()
+                   Main.txt_search.Text = "Matrix"
+                   Handler(Main, "txt_search_KeyPress", Main.txt_search, New KeyPressEventArgs(Chr(13)))
+                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled)
+                   Main.txt_search.Text = ""
+                   Handler(Main, "txt_search_KeyPress", Main.txt_search, New KeyPressEventArgs(Chr(13)))
+                   Main.lst_movie.Items(0).Selected = True
+                   Assert.True(Main.btn_sil.Enabled And Main.btn_duzenle.Enabled)
+                   Main.lst_movie.Items(0).Selected = False
+                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled)
+                   Main.lst_movie.Items(0).Selected = True
                    Answer(DialogResult.No)
                    Main.btn_sil.PerformClick()
                    Assert.Equal(3, Names().Length)
@@ -213,6 +227,7 @@ Public Class ArchiveTests
                    Answer()
                    Main.btn_veritabanini_bosalt.PerformClick()
                    Assert.Empty(Names())
+                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled)
                    Assert.Equal("0 adet kayıt listelendi", Main.lbl_comment.Text)
                    Assert.Empty(Directory.GetFiles(Path.Combine(Program, "Images")))
                End Sub)
