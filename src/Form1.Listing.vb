@@ -56,6 +56,7 @@ Partial Public Class Form1
         lst_movie.Items.Clear()
         btn_duzenle.Enabled = False
         btn_sil.Enabled = False
+        mnu_sil_2.Enabled = False
 
         Dim aranan As String = "%" & SearchText & "%"
         Cmd.CommandText = "SELECT *,(select type_name from tblTypes where type_id=movie_category) as Kategori from tblMovies where movie_turkish_name like ? or movie_original_name like ? or movie_director like ? or movie_script_writer like ? or movie_cast like ? or movie_type like ?" + SearchIMDBId + " order by movie_turkish_name"

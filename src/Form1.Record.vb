@@ -274,6 +274,7 @@ Partial Public Class Form1
         If lst_movie.SelectedItems.Count > 0 Then
             btn_duzenle.Enabled = True
             btn_sil.Enabled = True
+            mnu_sil_2.Enabled = True
             btn_kaydet.Enabled = False
             mnu_kaydet.Enabled = False
             btn_yurut.Enabled = True
@@ -362,6 +363,7 @@ Partial Public Class Form1
         Else
             btn_duzenle.Enabled = False
             btn_sil.Enabled = False
+            mnu_sil_2.Enabled = False
             btn_yurut.Enabled = False
         End If
    End Sub

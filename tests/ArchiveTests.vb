@@ -206,16 +206,16 @@ Public Class ArchiveTests
                    Main.Show()
                    Main.txt_search.Text = "Matrix"
                    Handler(Main, "txt_search_KeyPress", Main.txt_search, New KeyPressEventArgs(Chr(13)))
-                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled)
+                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled Or Main.mnu_sil_2.Enabled)
                    Main.txt_search.Text = ""
                    Handler(Main, "txt_search_KeyPress", Main.txt_search, New KeyPressEventArgs(Chr(13)))
                    Main.lst_movie.Items(0).Selected = True
-                   Assert.True(Main.btn_sil.Enabled And Main.btn_duzenle.Enabled)
+                   Assert.True(Main.btn_sil.Enabled And Main.btn_duzenle.Enabled And Main.mnu_sil_2.Enabled)
                    Main.lst_movie.Items(0).Selected = False
-                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled)
+                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled Or Main.mnu_sil_2.Enabled)
                    Main.lst_movie.Items(0).Selected = True
                    Answer(DialogResult.No)
-                   Main.btn_sil.PerformClick()
+                   Main.mnu_sil_2.PerformClick()
                    Assert.Equal(3, Names().Length)
                    Answer(DialogResult.Yes)
                    Main.btn_sil.PerformClick()
@@ -227,7 +227,7 @@ Public Class ArchiveTests
                    Answer()
                    Main.btn_veritabanini_bosalt.PerformClick()
                    Assert.Empty(Names())
-                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled)
+                   Assert.False(Main.btn_sil.Enabled Or Main.btn_duzenle.Enabled Or Main.mnu_sil_2.Enabled)
                    Assert.Equal("0 adet kayıt listelendi", Main.lbl_comment.Text)
                    Assert.Empty(Directory.GetFiles(Path.Combine(Program, "Images")))
                End Sub)
